@@ -184,10 +184,8 @@ End Class
     ''' The three GUIDs in ComClass must stay identical to ClassId, InterfaceId and EventsId.
     ''' Changing any of them breaks COM clients already registered against these identifiers.
     ''' </summary>
-    <ClassInterface(ClassInterfaceType.None)> _
     <Microsoft.VisualBasic.ComClass("bf3a1446-b0d5-496b-9ba2-7469c4b89633", _
     "b7efe5fb-eb16-4080-8b42-ceb70986e078", "fb53d31c-b7c0-4fa4-8bab-dccaf58962f3")> _
-    <Guid("bf3a1446-b0d5-496b-9ba2-7469c4b89633")> _
     Public Class certif_Ridotto
 
         Public Const ClassId As String = "bf3a1446-b0d5-496b-9ba2-7469c4b89633"
