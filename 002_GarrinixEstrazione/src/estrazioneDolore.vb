@@ -516,7 +516,7 @@ Public Class estrazioneDolore
                 Me.IsInitializedAnagpaz = False
                 m_status = k_msg_inizializzazione
                 RaiseEvent Status_Updated()
-                Me.Percorsi = New Garrinix.Btrieve.GarrinixPaths(Me.m_directoryGarrinix)
+                Me.Percorsi = New GarrinixPaths(Me.m_directoryGarrinix)
                 With Percorsi
                     If Not Me.IsInitializedAnagpaz Then
                         m_status = "Raccolgo Anagrafiche"
@@ -551,7 +551,7 @@ Public Class estrazioneDolore
                 RaiseEvent Status_Updated()
 
                 Dim strErr As String = Nothing
-                Me.Percorsi = New Garrinix.Btrieve.GarrinixPaths(Me.m_directoryGarrinix)
+                Me.Percorsi = New GarrinixPaths(Me.m_directoryGarrinix)
                 With Percorsi
                     Dim tabCondProb As String = "I"
 

@@ -533,7 +533,7 @@ Public Class estrazioneQuick
                     If Not IsInitializedAnagpaz Then
                         m_status = "Raccolgo Anagrafiche"
                         RaiseEvent Status_Updated()
-                        If CRUD.QueryNativo(Of Type_anagpaz)(.directoryGarrinix, .posizioneArchivi, myCondizione, TabellaPazienti, myErr) Then
+                        If Nativo.CRUD.QueryNativo(Of Type_anagpaz)(.directoryGarrinix, .posizioneArchivi, myCondizione, TabellaPazienti, myErr) Then
                             IsInitializedAnagpaz = True
                         Else
                             Throw New Exception(myErr)
@@ -634,7 +634,7 @@ Public Class estrazioneQuick
                     If Not IsInitializedProblem Then
                         m_status = "Raccolgo Diagnosi"
                         RaiseEvent Status_Updated()
-                        If CRUD.QueryNativo(Of Type_problemi)(.directoryGarrinix, .posizioneArchivi, myID, Me.TabellaProblemi, myErr) Then
+                        If Nativo.CRUD.QueryNativo(Of Type_problemi)(.directoryGarrinix, .posizioneArchivi, myID, Me.TabellaProblemi, myErr) Then
                             IsInitializedProblem = True
                         Else
                             Throw New Exception(" InitProblemi " & myErr)
@@ -649,7 +649,7 @@ Public Class estrazioneQuick
                     If Not IsInitializedMisure Then
                         m_status = "Raccolgo Misure"
                         RaiseEvent Status_Updated()
-                        If CRUD.QueryNativo(Of Type_misure)(.directoryGarrinix, .posizioneArchivi, myID, Me.TabellaMisure, myErr) Then
+                        If Nativo.CRUD.QueryNativo(Of Type_misure)(.directoryGarrinix, .posizioneArchivi, myID, Me.TabellaMisure, myErr) Then
                             IsInitializedMisure = True
                         Else
                             Throw New Exception(" InitMisure " & myErr)
@@ -663,7 +663,7 @@ Public Class estrazioneQuick
                     If Not IsInitializedAnamnesi Then
                         m_status = "Raccolgo Anamnesi"
                         RaiseEvent Status_Updated()
-                        If CRUD.QueryNativo(Of Type_anmp)(.directoryGarrinix, .posizioneArchivi, myID, Me.TabellaAnamnesi, myErr) Then
+                        If Nativo.CRUD.QueryNativo(Of Type_anmp)(.directoryGarrinix, .posizioneArchivi, myID, Me.TabellaAnamnesi, myErr) Then
                             IsInitializedAnamnesi = True
                         Else
                             Throw New Exception(" InitAnamnesi " & myErr)
@@ -678,7 +678,7 @@ Public Class estrazioneQuick
                         Me.TabellaEsenzioni = New List(Of Type_esenz)
                         m_status = "Raccolgo Esenzioni"
                         RaiseEvent Status_Updated()
-                        If CRUD.QueryNativo(Of Type_esenz)(.directoryGarrinix, .posizioneArchivi, myID, Me.TabellaEsenzioni, myErr) Then
+                        If Nativo.CRUD.QueryNativo(Of Type_esenz)(.directoryGarrinix, .posizioneArchivi, myID, Me.TabellaEsenzioni, myErr) Then
                             IsInitializedEsenzio = True
                         Else
                             Throw New Exception(" InitEsenzioni " & myErr)
@@ -693,7 +693,7 @@ Public Class estrazioneQuick
                         Me.TabellaPrescrizioni = New List(Of Type_prescriz)
                         m_status = "Raccolgo Prescrizioni"
                         RaiseEvent Status_Updated()
-                        If CRUD.QueryNativo(Of Type_prescriz)(.directoryGarrinix, .posizioneArchivi, myID, Me.TabellaPrescrizioni, myErr) Then
+                        If Nativo.CRUD.QueryNativo(Of Type_prescriz)(.directoryGarrinix, .posizioneArchivi, myID, Me.TabellaPrescrizioni, myErr) Then
                             IsInitializedPrescriz = True
                             ' The flag is set first because RiduciListaTerapie throws when
                             ' IsInitializedPrescriz is False.
@@ -710,7 +710,7 @@ Public Class estrazioneQuick
                     If Not IsInitializedTSFBDF1 Then
                         m_status = "Raccolgo Elenco Farmaci"
                         RaiseEvent Status_Updated()
-                        If CRUD.QueryNativo(Of Type_tsfbdf01)(.directoryGarrinix, .posizioneBDF, myID, Me.TabellaBDF, myErr) Then
+                        If Nativo.CRUD.QueryNativo(Of Type_tsfbdf01)(.directoryGarrinix, .posizioneBDF, myID, Me.TabellaBDF, myErr) Then
                             IsInitializedTSFBDF1 = True
                         Else
                             Throw New Exception(myErr)
@@ -741,7 +741,7 @@ Public Class estrazioneQuick
                     If Not IsInitializedEsdat2 Then
                         m_status = "Elaborazione Tabella Esiti Esami"
                         RaiseEvent Status_Updated()
-                        If CRUD.QueryNativo(Of Type_esdat2)(.directoryGarrinix, .posizioneArchivi, myID, Me.TabellaEsdat2, myErr) Then
+                        If Nativo.CRUD.QueryNativo(Of Type_esdat2)(.directoryGarrinix, .posizioneArchivi, myID, Me.TabellaEsdat2, myErr) Then
                             IsInitializedEsdat2 = True
                         Else
                             Throw New Exception(" InitPrescrizioni " & myErr)
@@ -802,7 +802,7 @@ Public Class estrazioneQuick
                         m_status = "Raccolgo Elenco Farmaci"
                         RaiseEvent Status_Updated()
                         t0 = Date.Now.Ticks
-                        If CRUD.QueryNativo(Of Type_tsfbdf01)(.directoryGarrinix, .posizioneBDF, myID, Me.TabellaBDF, myErr) Then
+                        If Nativo.CRUD.QueryNativo(Of Type_tsfbdf01)(.directoryGarrinix, .posizioneBDF, myID, Me.TabellaBDF, myErr) Then
                             toMS = (Date.Now.Ticks - t0) / 10000
                             IsInitializedTSFBDF1 = True
                         Else

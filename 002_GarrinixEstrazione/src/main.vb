@@ -1,4 +1,4 @@
-Imports Garrinix.Estrazione.garrinix.helper
+Imports Garrinix.helper
 
 Public Class prescrizione
    ''' <summary>
@@ -31,7 +31,7 @@ Public Class prescrizione
    End Sub
 
 End Class
-Namespace garrinix.helper
+Namespace Global.Garrinix.helper
    Public Class KeyfarmFromATC
 
       Public Property ATC As String

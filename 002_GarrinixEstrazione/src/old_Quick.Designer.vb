@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class old_Quick
+Partial Class Quick
     Inherits System.Windows.Forms.Form
 
     'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
@@ -22,7 +22,7 @@ Partial Class old_Quick
     'Non modificarla nell'editor del codice.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(old_Quick))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Quick))
         Me.btEstrazioneQuick = New System.Windows.Forms.Button()
         Me.btSalvaXLS = New System.Windows.Forms.Button()
         Me.Label4 = New System.Windows.Forms.Label()

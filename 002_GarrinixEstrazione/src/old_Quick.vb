@@ -1,4 +1,4 @@
-Public Class old_Quick
+Public Class Quick
 
 #Region " DECLARETIONS "
 
@@ -303,7 +303,7 @@ Public Class old_Quick
     End Sub
 
     Private Sub OPZIONIToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OPZIONIToolStripMenuItem.Click
-        QuickOpzioni.ShowDialog()
+        Opzioni.ShowDialog()
         ' The doctor name is re-read after the dialog closes, so a new PathGarrinixINI takes effect
         ' here. A missing garrinix.ini throws out of this handler.
         Info_fromGarrinixIni(My.Settings.PathGarrinixINI)
