@@ -320,6 +320,7 @@ Public Class Opzioni
                     .Rows.Add(dr)
 
                 End With
+                DataGridView1.DataSource = dt_Info.DefaultView
 
             Catch ex As Exception
                 MsgBox(ex.Message)

@@ -167,6 +167,7 @@ Public Class Quick
                 .DataInizioRicercaBMI = .DataInizioRicercaProblemi
 
                 .RiempieElencoPazienti()
+                .CaricaAdesioni()
                 .PreparaDati()
                 .EstraiDati(m_SeparatoreCSV)
 
@@ -281,10 +282,12 @@ Public Class Quick
 
     Private Sub AvviaEstrazioneQuick()
         ProgressBar1.Visible = True
+        m_SeparatoreCSV = Choose(My.Settings.DoloreSeparatoreElencoCSV, ";", vbTab, My.Settings.DoloreSeparatoreElencoCSVCustom)
 
         ' The extractor is built once from PathGarrinixINI and reused. Later changes to that
         ' setting do not rebuild it.
         If estrazioneQuick Is Nothing Then estrazioneQuick = New estrazioneQuick(My.Settings.PathGarrinixINI)
+        If estrazioneDolo Is Nothing Then estrazioneDolo = New estrazioneDolore(My.Settings.PathGarrinixINI)
         ' The start is 365 days back, not one calendar year. If 29 February falls in the span, the
         ' start is one day after the same date a year earlier.
         estrazioneQuick.DataInizioEstrazione = dtpDataFineEstrazione.Value.AddDays(-365)
@@ -292,6 +295,7 @@ Public Class Quick
         estrazioneQuick.DataFineEstrazione = dtpDataFineEstrazione.Value
 
         EstraiQuick(dtpDataFineEstrazione.Value)
+        EstraiDolore(dtpDataFineEstrazione.Value)
 
         ' This line also runs after a failed extraction, because EstraiQuick catches its own
         ' errors.

@@ -175,9 +175,8 @@ Public Class paziente
                 p.diagnosi = (New String(el.diagnosi)).Trim
                 p.dataInizio = Date.FromOADate(el.dataA)
                 ' Only a problem with status "C" or "I" gets a real end date; any other status
-                ' gets OLE date 0 (30/12/1899), so an open problem falls outside any later date
-                ' range.
-                p.dataFine = IIf(el.status = "C" Or el.status = "I", Date.FromOADate(el.datam), Date.FromOADate(0))
+                ' (an open problem) gets today's date, as it lasts until today.
+                p.dataFine = IIf(el.status = "C" Or el.status = "I", Date.FromOADate(el.datam), Date.Today)
                 p.descrizione = (New String(el.dexDiagnosi)).Trim
                 problemi.Add(p)
 
@@ -560,12 +559,10 @@ Public Class paziente
                 ' List.Contains compares exactly and is case-sensitive. It matches only because
                 ' codiceEsame was trimmed at the end on load.
                 If listaCodEsame.Contains(el.codiceEsame) Then
-                    If CBool(result.Value) Then
                         If result.data < el.dataEsame Then
                             result.data = el.dataEsame
                             result.Value = el.valore
                         End If
-                    End If
                 End If
             Next
         End If
