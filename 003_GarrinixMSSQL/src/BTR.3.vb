@@ -15,7 +15,7 @@ Partial Public Class BTR
     ''' Shared helper holding the Entity Framework context that every method here opens through
     ''' SetBTRConnection.
     ''' </summary>
-    Protected general As General
+    Protected general As New General
 
 #Region "Generic"
     <ComVisible(False)>

@@ -33,7 +33,7 @@ Partial Public Class BTR
 				Case GetType(anagpaz)
 					' This branch reads from anagpaz_chiara(passPhrase) rather than an entity set,
 					' as do the GarrinixIni and ioarc07 branches.
-					Dim q = general.modelBTR.anagpaz_chiara(passPhrase).OrderBy(Function(n) n.codice)
+					Dim q = general.modelBTR.anagpaz_chiara(passPhrase).OrderBy(Function(n) n.codcli)
 					' A List(Of anagpaz) cannot be cast straight to List(Of T) while T is open, so
 					' it is cast to Object first. That moves the check to run time, where it
 					' succeeds because this branch is only reached when T is anagpaz. ToList runs
@@ -211,7 +211,7 @@ Partial Public Class BTR
 					listaRecords = CType(CType(q.ToList, Object), List(Of T))
 
 				Case GetType(GarrinixIni)
-					Dim q = general.modelBTR.GarrinixIni_chiara(passPhrase).OrderBy(Function(n) n.modo)
+					Dim q = general.modelBTR.GarrinixIni_chiara(passPhrase).OrderBy(Function(n) n.key)
 					listaRecords = CType(CType(q.ToList, Object), List(Of T))
 
 				Case GetType(imgindx)
@@ -318,7 +318,7 @@ Partial Public Class BTR
 					listaRecords = CType(CType(q.ToList, Object), List(Of T))
 
 				Case GetType(ioarc07)
-					Dim q = general.modelBTR.ioarc07_chiara(passPhrase).OrderBy(Function(n) n.idpaziente)
+					Dim q = general.modelBTR.ioarc07_chiara(passPhrase).OrderBy(Function(n) n.idassistito)
 					listaRecords = CType(CType(q.ToList, Object), List(Of T))
 
 				Case GetType(ioarc04)
@@ -368,6 +368,124 @@ Partial Public Class BTR
 		' On success errore is never written, so it keeps any earlier text. Callers should test
 		' the return value, not errore.
 		Return ritorno
+	End Function
+
+	''' <summary>
+	''' Loads every row of the table mapped to T, sorted by its description, as
+	''' QueryGenericsOrderByCodice does by key. anagpaz comes decrypted through
+	''' anagpaz_chiara(passPhrase) and is sorted by cognome, then Nome.
+	''' </summary>
+	<System.Runtime.InteropServices.ComVisible(False)>
+	Public Function QueryGenericsOrderByDescr(Of T)(ByVal idGarrinixBTR As String, ByRef listaRecords As List(Of T), ByRef errore As String) As Boolean
+		Dim ritorno As Boolean
+		Try
+			general.SetBTRConnection(idGarrinixBTR)
+
+			Select Case GetType(T)
+				Case GetType(anagpaz)
+					Dim q = general.modelBTR.anagpaz_chiara(passPhrase).OrderBy(Function(n) n.cognome).ThenBy(Function(n) n.Nome)
+					listaRecords = CType(CType(q.ToList, Object), List(Of T))
+
+				Case Else
+					Throw New Exception("Tipo non gestito: " & GetType(T).Name)
+			End Select
+
+			ritorno = True
+		Catch ex As Exception
+			errore = "QueryGenericsOrderByDescr: " & ex.Message
+			If ex.InnerException IsNot Nothing Then errore = errore & " " &
+				ex.InnerException.Message
+			Call General.ScriviLog(errore)
+		End Try
+
+		Return ritorno
+	End Function
+
+	''' <summary>
+	''' The exemption-for-pathology row with key numvoce = codice. Returns True with tabespat
+	''' Nothing when no row matches.
+	''' </summary>
+	Public Function QuerytabespatDaNumvoce(ByVal idGarrinixBTR As String, ByVal codice As Int16, ByRef tabespat As tabespat, ByRef errore As String) As Boolean
+		Try
+			general.SetBTRConnection(idGarrinixBTR)
+			tabespat = general.modelBTR.tabespats.Where(Function(n) n.numvoce = codice).FirstOrDefault
+			Return True
+		Catch ex As Exception
+			errore = ex.Message
+			If ex.InnerException IsNot Nothing Then errore &= " " & ex.InnerException.Message
+			General.ScriviLog("QuerytabespatDaNumvoce: " & errore)
+		End Try
+	End Function
+
+	''' <summary>
+	''' The exemption-for-status row with key numvoce = codice. Returns True with tabestat
+	''' Nothing when no row matches.
+	''' </summary>
+	Public Function QueryTabestatDaNumvoce(ByVal idGarrinixBTR As String, ByVal codice As Int16, ByRef tabestat As tabestat, ByRef errore As String) As Boolean
+		Try
+			general.SetBTRConnection(idGarrinixBTR)
+			tabestat = general.modelBTR.tabestats.Where(Function(n) n.numvoce = codice).FirstOrDefault
+			Return True
+		Catch ex As Exception
+			errore = ex.Message
+			If ex.InnerException IsNot Nothing Then errore &= " " & ex.InnerException.Message
+			General.ScriviLog("QueryTabestatDaNumvoce: " & errore)
+		End Try
+	End Function
+
+	''' <summary>
+	''' The rare-disease row with key codreg = valore. Returns True with Tabmrare Nothing when no
+	''' row matches.
+	''' </summary>
+	Public Function QueryTabmrareDaCodreg(ByVal idGarrinixBTR As String, ByVal valore As String, ByRef Tabmrare As tabMRare, ByRef errore As String) As Boolean
+		Try
+			general.SetBTRConnection(idGarrinixBTR)
+			Tabmrare = general.modelBTR.tabMRares.Where(Function(n) n.codreg = valore).FirstOrDefault
+			Return True
+		Catch ex As Exception
+			errore = ex.Message
+			If ex.InnerException IsNot Nothing Then errore &= " " & ex.InnerException.Message
+			General.ScriviLog("QueryTabmrareDaCodreg: " & errore)
+		End Try
+	End Function
+
+#End Region
+
+#Region "INSERT"
+
+	''' <summary>
+	''' Adds record to the set of its type and saves, as BDF.InsertGeneric does; SaveChanges must
+	''' report one row. Generic methods cannot be called through COM.
+	''' </summary>
+	<System.Runtime.InteropServices.ComVisible(False)>
+	Public Function InsertGeneric(Of T)(ByVal idGarrinixBTR As String, ByRef record As T, ByRef errore As String) As Boolean
+		Try
+			general.SetBTRConnection(idGarrinixBTR)
+
+			Select Case GetType(T)
+				Case GetType(esDaReg)
+					Dim rr As esDaReg = Convert.ChangeType(record, GetType(esDaReg))
+					general.modelBTR.esDaRegs.AddObject(rr)
+				Case Else
+					Throw New Exception("Tipo non gestito: " & (GetType(T).Name))
+			End Select
+
+			If (general.modelBTR.SaveChanges <> 1) Then Throw New Exception("ERRORE: InsertGeneric in inserimento record. Il conteggio dei record non corrisponde.")
+
+			Return True
+
+		Catch ex As Exception
+			errore = ex.Message
+			If (ex.InnerException IsNot Nothing) Then errore = errore & " " & ex.InnerException.Message
+			General.ScriviLog("InsertGeneric: " & errore)
+			' As in BDF: dropping the context drops the unsaved added object.
+			If (general.modelBTR IsNot Nothing) Then
+				general.modelBTR.Dispose()
+				general.modelBTR = Nothing
+			End If
+			Return False
+		End Try
+
 	End Function
 
 #End Region

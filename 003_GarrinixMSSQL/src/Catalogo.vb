@@ -3,8 +3,6 @@ Imports System.Data.SqlClient
 Imports Microsoft.SqlServer.Management
 Imports Garrinix.MSSQL.General
 
-<Guid("4fce0e25-a3d3-4d87-b294-5668b9001a46")> _
-<ClassInterface(ClassInterfaceType.None)> _
 <ComClass(Catalogo.ClassId, Catalogo.InterfaceId, Catalogo.EventsId)> _
 Public Class Catalogo
 

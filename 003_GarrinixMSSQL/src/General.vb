@@ -55,6 +55,28 @@ Public Class General
     Private FileConfigCache As XDocument
     Private FileConfigCacheTime As Date
     ''' <summary>
+    ''' Tables that BTR.ExportBulkGeneric(idGarrinixBTR, fcbTabella, errore) can export.
+    ''' </summary>
+    Public Enum FCB
+        anagpaz
+        esenz
+        problemi
+        prescriz
+        ricette
+        esdat1
+        esdat2
+        esDaReg
+        certif
+    End Enum
+    ''' <summary>
+    ''' Tables whose columns BTR.CryptaTabella encrypts.
+    ''' </summary>
+    Public Enum BTR_IdTabelle
+        anagpaz
+        ioarc07
+        GarrinixIni
+    End Enum
+    ''' <summary>
     ''' COM creation requires this public parameterless constructor.
     ''' </summary>
     Public Sub New()
@@ -190,7 +212,7 @@ Public Class General
             model = New GARRINIXEntities(conn)
 
             'create the opposite sqlserver connectionstring
-            Dim SqlBuilder As New SqlClient.SqlConnectionStringBuilder
+            Dim SqlBuilder As New SqlConnectionStringBuilder
             ' This plain SqlClient string always carries User ID and Password and never Integrated
             ' Security, whatever integratedSecurity holds. ImpostaVersioneDBminimaSuTabellaConfig
             ' opens its SqlDataAdapter with the BTR copy of it.
@@ -271,7 +293,7 @@ Public Class General
             modelCatalogo = New EntitiesCatalogo(conn)
 
             'create the opposite sqlserver connectionstring
-            Dim SqlBuilder As New SqlClient.SqlConnectionStringBuilder
+            Dim SqlBuilder As New SqlConnectionStringBuilder
             SqlBuilder.MultipleActiveResultSets = True
             SqlBuilder.DataSource = datasource
             SqlBuilder.InitialCatalog = catalog
@@ -340,7 +362,7 @@ Public Class General
             modelBTR = New EntitiesIATROSBTR(conn)
 
             'create the opposite sqlserver connectionstring
-            Dim SqlBuilder As New SqlClient.SqlConnectionStringBuilder
+            Dim SqlBuilder As New SqlConnectionStringBuilder
             SqlBuilder.MultipleActiveResultSets = True
             SqlBuilder.DataSource = datasource
             SqlBuilder.InitialCatalog = catalog
@@ -412,7 +434,7 @@ Public Class General
             modelBDF = New EntitiesGarrinixBDF(conn)
 
             'create the opposite sqlserver connectionstring
-            Dim SqlBuilder As New SqlClient.SqlConnectionStringBuilder
+            Dim SqlBuilder As New SqlConnectionStringBuilder
             SqlBuilder.MultipleActiveResultSets = True
             SqlBuilder.DataSource = datasource
             SqlBuilder.InitialCatalog = catalog
@@ -1243,7 +1265,7 @@ Public Class General
             Dim dt As New DataTable
             Dim sql As String
             sql = "SELECT COUNT(*) FROM sys.objects WHERE object_id = OBJECT_ID(N'dbDOGE_tblTempNotifiche') OR object_id = OBJECT_ID(N'Svafra')"
-            Dim da As New SqlClient.SqlDataAdapter(sql, modelBTRConnectionString)
+            Dim da As New SqlDataAdapter(sql, modelBTRConnectionString)
             da.Fill(dt)
             ' Each OBJECT_ID matches at most one row, so a count of 2 means both tables exist.
             If dt IsNot Nothing AndAlso dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0).ToString.Trim = "2" Then

@@ -5,9 +5,9 @@ Imports System.Data
 Imports System.Text
 
 
-<System.Runtime.InteropServices.Guid("145102c0-5461-4937-8005-03afb07f5f36"), _
- Microsoft.VisualBasic.ComClass(INPS.ClassId, INPS.InterfaceId, INPS.EventsId)> _
+<Microsoft.VisualBasic.ComClass(INPS.ClassId, INPS.InterfaceId, INPS.EventsId)> _
 Partial Public Class INPS
+    Implements _INPS
 
 #Region "COM GUIDs"
     ' These  GUIDs provide the COM identity for this class 
@@ -20,94 +20,6 @@ Partial Public Class INPS
 
     'general class
     Private general As New General
-
-    <System.Runtime.InteropServices.ComVisible(True)> _
-    Public Interface _INPS
-
-        'config MEF
-
-        Function ScriviConfig(ByVal passaA As String, _
-                              ByRef config As ConfigMEF, _
-                              ByRef errore As String) As Boolean
-
-        Function QueryConfig(ByVal passaA As String, _
-                             ByRef config As ConfigMEF, _
-                             ByRef errore As String) As Boolean
-
-        Function ScriviConfigDatiInChiaro(ByVal passaA As String, _
-                                          ByRef config As ConfigMEF, _
-                                          ByRef errore As String) As Boolean
-
-        Function QueryConfigDatiInChiaro(ByVal passaA As String, _
-                                         ByRef config As ConfigMEF, _
-                                         ByRef errore As String) As Boolean
-
-
-        'ESENZIONE TICKET, DET.4, DET.5
-
-        Function ScriviCertificato(ByVal passaA As String, _
-                                   ByVal idCertificato As String, _
-                                   ByVal codiceFiscale As String, _
-                                   ByVal dataRicezione As DateTime, _
-                                   ByVal tipo As String, _
-                                   ByVal messaggioXML As String, _
-                                   ByRef errore As String) As Boolean
-
-        Function QueryCertificato(ByVal passaA As String, _
-                                  ByVal idCertificato As String, _
-                                  ByRef certificato As CertificatoINPS, _
-                                  ByRef errore As String) As Boolean
-
-        Function QueryCertificato(ByVal passaA As String, _
-                                  ByVal codiceFiscale As String, _
-                                  ByVal dataInizio As DateTime, _
-                                  ByVal dataFine As DateTime, _
-                                  ByRef certificato() As CertificatoINPS, _
-                                  ByRef errore As String) As Boolean
-
-
-        'PDF esenzione per invalidita'
-
-        Function ScriviCertificatoInvalidita(ByVal passaA As String, _
-                                             ByVal idCertificato As String, _
-                                             ByVal codiceFiscale As String, _
-                                             ByVal messaggioXML As String, _
-                                             ByVal attestato() As Byte, _
-                                             ByVal certificato() As Byte, _
-                                             ByRef errore As String) As Boolean
-
-        Function QueryCertificatoInvalidita(ByVal passaA As String, _
-                                            ByVal idCertificato As String, _
-                                            ByRef certificato As CertificatoINPSInvalidita, _
-                                            ByRef errore As String) As Boolean
-
-        Function QueryCertificatoInvalidita(ByVal passaA As String, _
-                                            ByVal codiceFiscale As String, _
-                                            ByVal dataInizio As DateTime, _
-                                            ByVal dataFine As DateTime, _
-                                            ByRef certificato() As CertificatoINPSInvalidita, _
-                                            ByRef errore As String) As Boolean
-
-        Function QueryCertificatoInvaliditaPDF(ByVal passaA As String, _
-                                               ByVal idCertificato As String, _
-                                               ByRef pdfAttestato() As Byte, _
-                                               ByRef pdfCertificato() As Byte, _
-                                               ByRef errore As String) As Boolean
-
-
-        'Log errori certificati
-
-        Function ScriviCertificatoLogErrore(ByVal passaA As String, _
-                                            ByVal codiceFiscale As String, _
-                                            ByVal messaggioXML As String, _
-                                            ByVal stringaErrori As String, _
-                                            ByRef errore As String) As Boolean
-
-        Function QueryCertificatoLogErrore(ByVal passaA As String, _
-                                           ByRef certificati() As CertificatoINPS, _
-                                           ByRef errore As String) As Boolean
-
-    End Interface
 
 
     Public Function ScriviConfig(ByVal passaA As String, _
@@ -324,6 +236,95 @@ Partial Public Class INPS
         Return ret
     End Function
 
+    Public Function QueryCertificato(ByVal passaA As String, _
+                                     ByVal idCertificato As String, _
+                                     ByRef certificato As CertificatoINPS, _
+                                     ByRef errore As String) As Boolean Implements _INPS.QueryCertificato
+
+        Dim ret As Boolean = False
+
+        Try
+            'setto la connessione
+            general.SetModelConnection(passaA)
+
+            'cerco certificato
+            Dim cert = (From c In general.model.CertificatiINPS
+                        Where c.IdCertificato = idCertificato
+                        Select c).FirstOrDefault
+            If cert Is Nothing Then
+                Throw New Exception("Certificato non trovato: " & idCertificato)
+            End If
+            certificato = CertificatoInChiaro(cert)
+            ret = True
+            '
+        Catch ex As Exception
+            errore = ex.Message
+            If ex.InnerException IsNot Nothing Then
+                errore &= " " & ex.InnerException.Message
+                If ex.InnerException.InnerException IsNot Nothing Then
+                    errore &= " " & ex.InnerException.InnerException.Message
+                End If
+            End If
+            general.ScriviLog("INPS QueryCertificato: " & errore)
+        End Try
+
+        Return ret
+    End Function
+
+    Public Function QueryCertificato(ByVal passaA As String, _
+                                     ByVal codiceFiscale As String, _
+                                     ByVal dataInizio As DateTime, _
+                                     ByVal dataFine As DateTime, _
+                                     ByRef certificato() As CertificatoINPS, _
+                                     ByRef errore As String) As Boolean Implements _INPS.QueryCertificato
+
+        Dim ret As Boolean = False
+
+        Try
+            'setto la connessione
+            general.SetModelConnection(passaA)
+
+            'il codice fiscale e' memorizzato cifrato
+            Dim cfCifrato As String = Des3.EncryptText(codiceFiscale)
+            Dim listaCertificati As New List(Of CertificatoINPS)
+            'query
+            For Each cert In (From c In general.model.CertificatiINPS
+                              Where c.CodiceFiscale = cfCifrato AndAlso c.DataInvio >= dataInizio AndAlso c.DataInvio <= dataFine
+                              Order By c.DataInvio
+                              Select c)
+                listaCertificati.Add(CertificatoInChiaro(cert))
+            Next
+
+            'restituisco
+            certificato = listaCertificati.ToArray
+            ret = True
+            '
+        Catch ex As Exception
+            errore = ex.Message
+            If ex.InnerException IsNot Nothing Then
+                errore &= " " & ex.InnerException.Message
+                If ex.InnerException.InnerException IsNot Nothing Then
+                    errore &= " " & ex.InnerException.InnerException.Message
+                End If
+            End If
+            general.ScriviLog("INPS QueryCertificato: " & errore)
+        End Try
+
+        Return ret
+    End Function
+
+    Private Function CertificatoInChiaro(ByVal cert As CertificatoINPS) As CertificatoINPS
+        Dim certPerInvio As New CertificatoINPS
+        certPerInvio.IdCertificato = cert.IdCertificato
+        certPerInvio.CodiceFiscale = Des3.DecryptText(cert.CodiceFiscale)
+        certPerInvio.DataInvio = cert.DataInvio
+        certPerInvio.DataRicezione = cert.DataRicezione
+        certPerInvio.Tipo = cert.Tipo
+        certPerInvio.MessaggioXML = cert.MessaggioXML
+        certPerInvio.Autore = cert.Autore
+        Return certPerInvio
+    End Function
+
     'PDF esenzione per invalidita'
 
     Public Function ScriviCertificatoInvalidita(ByVal passaA As String, _
@@ -374,6 +375,133 @@ Partial Public Class INPS
         End Try
 
         Return ret
+    End Function
+
+    Public Function QueryCertificatoInvalidita(ByVal passaA As String, _
+                                               ByVal idCertificato As String, _
+                                               ByRef certificato As CertificatoINPSInvalidita, _
+                                               ByRef errore As String) As Boolean Implements _INPS.QueryCertificatoInvalidita
+
+        Dim ret As Boolean = False
+
+        Try
+            'setto la connessione
+            general.SetModelConnection(passaA)
+
+            'cerco certificato
+            Dim cert = (From c In general.model.CertificatiINPSInvalidita
+                        Where c.IdCertificato = idCertificato
+                        Select c).FirstOrDefault
+            If cert Is Nothing Then
+                Throw New Exception("Certificato non trovato: " & idCertificato)
+            End If
+            certificato = CertificatoInvaliditaInChiaro(cert)
+            ret = True
+            '
+        Catch ex As Exception
+            errore = ex.Message
+            If ex.InnerException IsNot Nothing Then
+                errore &= " " & ex.InnerException.Message
+                If ex.InnerException.InnerException IsNot Nothing Then
+                    errore &= " " & ex.InnerException.InnerException.Message
+                End If
+            End If
+            general.ScriviLog("INPS QueryCertificatoInvalidita: " & errore)
+        End Try
+
+        Return ret
+    End Function
+
+    Public Function QueryCertificatoInvalidita(ByVal passaA As String, _
+                                               ByVal codiceFiscale As String, _
+                                               ByVal dataInizio As DateTime, _
+                                               ByVal dataFine As DateTime, _
+                                               ByRef certificato() As CertificatoINPSInvalidita, _
+                                               ByRef errore As String) As Boolean Implements _INPS.QueryCertificatoInvalidita
+
+        Dim ret As Boolean = False
+
+        Try
+            'setto la connessione
+            general.SetModelConnection(passaA)
+
+            'il codice fiscale e' memorizzato cifrato
+            Dim cfCifrato As String = Des3.EncryptText(codiceFiscale)
+            Dim listaCertificati As New List(Of CertificatoINPSInvalidita)
+            'query
+            For Each cert In (From c In general.model.CertificatiINPSInvalidita
+                              Where c.CodiceFiscale = cfCifrato AndAlso c.DataInvio >= dataInizio AndAlso c.DataInvio <= dataFine
+                              Order By c.DataInvio
+                              Select c)
+                listaCertificati.Add(CertificatoInvaliditaInChiaro(cert))
+            Next
+
+            'restituisco
+            certificato = listaCertificati.ToArray
+            ret = True
+            '
+        Catch ex As Exception
+            errore = ex.Message
+            If ex.InnerException IsNot Nothing Then
+                errore &= " " & ex.InnerException.Message
+                If ex.InnerException.InnerException IsNot Nothing Then
+                    errore &= " " & ex.InnerException.InnerException.Message
+                End If
+            End If
+            general.ScriviLog("INPS QueryCertificatoInvalidita: " & errore)
+        End Try
+
+        Return ret
+    End Function
+
+    Public Function QueryCertificatoInvaliditaPDF(ByVal passaA As String, _
+                                                  ByVal idCertificato As String, _
+                                                  ByRef pdfAttestato() As Byte, _
+                                                  ByRef pdfCertificato() As Byte, _
+                                                  ByRef errore As String) As Boolean Implements _INPS.QueryCertificatoInvaliditaPDF
+
+        Dim ret As Boolean = False
+
+        Try
+            'setto la connessione
+            general.SetModelConnection(passaA)
+
+            'cerco certificato
+            Dim cert = (From c In general.model.CertificatiINPSInvalidita
+                        Where c.IdCertificato = idCertificato
+                        Select c).FirstOrDefault
+            If cert Is Nothing Then
+                Throw New Exception("Certificato non trovato: " & idCertificato)
+            End If
+            'restituisco pdf attestato e certificato
+            pdfAttestato = cert.Attestato
+            pdfCertificato = cert.Certificato
+            ret = True
+            '
+        Catch ex As Exception
+            errore = ex.Message
+            If ex.InnerException IsNot Nothing Then
+                errore &= " " & ex.InnerException.Message
+                If ex.InnerException.InnerException IsNot Nothing Then
+                    errore &= " " & ex.InnerException.InnerException.Message
+                End If
+            End If
+            general.ScriviLog("INPS QueryCertificatoInvaliditaPDF: " & errore)
+        End Try
+
+        Return ret
+    End Function
+
+    Private Function CertificatoInvaliditaInChiaro(ByVal cert As CertificatoINPSInvalidita) As CertificatoINPSInvalidita
+        Dim certPerInvio As New CertificatoINPSInvalidita
+        certPerInvio.IdCertificato = cert.IdCertificato
+        certPerInvio.CodiceFiscale = Des3.DecryptText(cert.CodiceFiscale)
+        certPerInvio.DataInvio = cert.DataInvio
+        certPerInvio.MessaggioXML = New UTF8Encoding().GetString(Convert.FromBase64String(cert.MessaggioXML))
+        certPerInvio.Attestato = cert.Attestato
+        certPerInvio.Certificato = cert.Certificato
+        certPerInvio.Autore = cert.Autore
+        Return certPerInvio
     End Function
 
     'Log errori certificati
@@ -467,3 +595,91 @@ Partial Public Class INPS
 
 
 End Class
+
+<System.Runtime.InteropServices.ComVisible(True)> _
+Public Interface _INPS
+
+    'config MEF
+
+    Function ScriviConfig(ByVal passaA As String, _
+                          ByRef config As ConfigMEF, _
+                          ByRef errore As String) As Boolean
+
+    Function QueryConfig(ByVal passaA As String, _
+                         ByRef config As ConfigMEF, _
+                         ByRef errore As String) As Boolean
+
+    Function ScriviConfigDatiInChiaro(ByVal passaA As String, _
+                                      ByRef config As ConfigMEF, _
+                                      ByRef errore As String) As Boolean
+
+    Function QueryConfigDatiInChiaro(ByVal passaA As String, _
+                                     ByRef config As ConfigMEF, _
+                                     ByRef errore As String) As Boolean
+
+
+    'ESENZIONE TICKET, DET.4, DET.5
+
+    Function ScriviCertificato(ByVal passaA As String, _
+                               ByVal idCertificato As String, _
+                               ByVal codiceFiscale As String, _
+                               ByVal dataRicezione As DateTime, _
+                               ByVal tipo As String, _
+                               ByVal messaggioXML As String, _
+                               ByRef errore As String) As Boolean
+
+    Function QueryCertificato(ByVal passaA As String, _
+                              ByVal idCertificato As String, _
+                              ByRef certificato As CertificatoINPS, _
+                              ByRef errore As String) As Boolean
+
+    Function QueryCertificato(ByVal passaA As String, _
+                              ByVal codiceFiscale As String, _
+                              ByVal dataInizio As DateTime, _
+                              ByVal dataFine As DateTime, _
+                              ByRef certificato() As CertificatoINPS, _
+                              ByRef errore As String) As Boolean
+
+
+    'PDF esenzione per invalidita'
+
+    Function ScriviCertificatoInvalidita(ByVal passaA As String, _
+                                         ByVal idCertificato As String, _
+                                         ByVal codiceFiscale As String, _
+                                         ByVal messaggioXML As String, _
+                                         ByVal attestato() As Byte, _
+                                         ByVal certificato() As Byte, _
+                                         ByRef errore As String) As Boolean
+
+    Function QueryCertificatoInvalidita(ByVal passaA As String, _
+                                        ByVal idCertificato As String, _
+                                        ByRef certificato As CertificatoINPSInvalidita, _
+                                        ByRef errore As String) As Boolean
+
+    Function QueryCertificatoInvalidita(ByVal passaA As String, _
+                                        ByVal codiceFiscale As String, _
+                                        ByVal dataInizio As DateTime, _
+                                        ByVal dataFine As DateTime, _
+                                        ByRef certificato() As CertificatoINPSInvalidita, _
+                                        ByRef errore As String) As Boolean
+
+    Function QueryCertificatoInvaliditaPDF(ByVal passaA As String, _
+                                           ByVal idCertificato As String, _
+                                           ByRef pdfAttestato() As Byte, _
+                                           ByRef pdfCertificato() As Byte, _
+                                           ByRef errore As String) As Boolean
+
+
+    'Log errori certificati
+
+    Function ScriviCertificatoLogErrore(ByVal passaA As String, _
+                                        ByVal codiceFiscale As String, _
+                                        ByVal messaggioXML As String, _
+                                        ByVal stringaErrori As String, _
+                                        ByRef errore As String) As Boolean
+
+    Function QueryCertificatoLogErrore(ByVal passaA As String, _
+                                       ByRef certificati() As CertificatoINPS, _
+                                       ByRef errore As String) As Boolean
+
+End Interface

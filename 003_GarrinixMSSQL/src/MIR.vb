@@ -244,9 +244,11 @@ Public Class MIR
         Try
             Call generale.SetModelConnection(passaA)
 
-            Dim query = From pz In generale.model.Pazienti
-                        Where pz.CodiceFiscale = codiceFiscale
+            Dim query = From pz In generale.model.PazientiMEF
+                        Where pz.codFiscAss = codiceFiscale
                         Select pz
+            paziente = query.FirstOrDefault
+            result = True
 
         Catch ex As Exception
             errore = ex.Message
