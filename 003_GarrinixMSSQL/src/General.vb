@@ -321,7 +321,8 @@ Public Class General
             builder.Provider = "System.Data.SqlClient"
 
             'Set the Metadata location.
-            builder.Metadata = "res://*/GARRINIX-BTR.ModelGarrinixBTR.csdl|res://*/GARRINIX-BTR.ModelGarrinixBTR.ssdl|res://*/GARRINIX-BTR.ModelGarrinixBTR.msl"
+            ' The four CALDELIX entity types (namespace ModelGarrinixCALDELIX) have a conceptual schema of their own.
+            builder.Metadata = "res://*/GARRINIX-BTR.ModelGarrinixBTR.csdl|res://*/GARRINIX-BTR.ModelGarrinixBTR.ssdl|res://*/GARRINIX-BTR.ModelGarrinixBTR.msl|res://*/GARRINIX-BTR.ModelGarrinixCALDELIX.csdl"
 
             'Set the provider-specific connection string.
             builder.ProviderConnectionString = "Data Source=" & datasource & ";Initial Catalog=" & catalog & ";"
