@@ -410,7 +410,7 @@ Public Class General
     ''' <param name="sqlDB">Variabile conterrà il database dove deve essere trascritto il tipo nel database SQL.</param>
     Public Shared Sub NomefileEPasswordESQLdatabaseDaType(Of T)(ByRef nomeFile As String _
                                                                , ByRef tipoPassword As String _
-                                                               , ByRef sqlDB As SQLdatabase
+                                                               , Optional ByRef sqlDB As SQLdatabase = SQLdatabase.IATROSBTR
                                                                )
         ' Each Case compares Type objects for exact equality. A subclass of a listed type does not
         ' match and ends in the Case Else exception, and only the first matching Case runs.

@@ -42,7 +42,7 @@ Public Class CRUD
     ''' Se il file non è in formato .TB27 non lancia errore ma cerca anche .TAB - per usare questo controllo vuol dire che i servizi passano attraverso questo modulo
     ''' Ricorda inserisci con InsertNativo le tabelle senza file
     ''' </summary>
-    Public Shared Function QueryNativo(Of T As {Structure})(ByVal directoryDDF As String, _
+    Public Shared Function QueryNativo(Of T As {Class, New})(ByVal directoryDDF As String, _
                                                             ByVal directoryArchiviTabelle As String, _
                                                             ByVal codiceRegione As String, _
                                                             ByRef lista As List(Of T), _
@@ -188,7 +188,7 @@ Public Class CRUD
             KeyBufferLength = CShort(keyBuffer.Length)
 
             fileName = System.Text.Encoding.ASCII.GetBytes(GetShortPath(filePath))
-            FileNameLen = CShort(dataBuffer.Length)
+            FileNameLen = CShort(fileName.Length)
 
             StatusCode = Native.BtrCall(Operation.Open, posBlock, keyBuffer, KeyBufferLength, fileName, FileNameLen, 0)
             If StatusCode <> 0 Then
@@ -234,7 +234,7 @@ Public Class CRUD
     ''' Legge con con le API del BTRIEVE SENZA passaggio ai SERVIZI del PSL: QUERY ma solo 1-2-5(dispense a tutti i Type_certif nel codcli) o 9-6 (fatture+ricette+certif) considerando in una lista solo i record [valoreInizio,valoreFine]
     ''' Ricorda inserisci con InsertNativo le tabelle senza file
     ''' </summary>
-    Public Shared Function QueryNativo_withLimit(Of T As {Structure})(ByVal directoryDDF As String, _
+    Public Shared Function QueryNativo_withLimit(Of T As {Class, New})(ByVal directoryDDF As String, _
                                                                       ByVal directoryArchiviTabelle As String, _
                                                                 ByVal codiceRegione As String, _
                                                                 ByVal idxInizio As Integer, _
@@ -1726,7 +1726,7 @@ Public Class CRUD
             KeyBufferLength = CShort(keyBuffer.Length)
 
             fileName = System.Text.Encoding.ASCII.GetBytes(GetShortPath(filePath))
-            FileNameLen = CShort(dataBuffer.Length)
+            FileNameLen = CShort(fileName.Length)
 
             StatusCode = Native.BtrCall(Operation.Open, posBlock, keyBuffer, KeyBufferLength, fileName, FileNameLen, 0)
             If StatusCode <> 0 Then
@@ -1886,7 +1886,7 @@ Public Class CRUD
             KeyBufferLength = CShort(keyBuffer.Length)
 
             fileName = System.Text.Encoding.ASCII.GetBytes(GetShortPath(filePath))
-            FileNameLen = CShort(dataBuffer.Length)
+            FileNameLen = CShort(fileName.Length)
 
             StatusCode = Native.BtrCall(Operation.Open, posBlock, keyBuffer, KeyBufferLength, fileName, FileNameLen, 0)
             If StatusCode <> 0 Then
@@ -1988,7 +1988,7 @@ Public Class CRUD
             KeyBufferLength = CShort(keyBuffer.Length)
 
             fileName = System.Text.Encoding.ASCII.GetBytes(GetShortPath(filePath))
-            FileNameLen = CShort(dataBuffer.Length)
+            FileNameLen = CShort(fileName.Length)
 
             StatusCode = Native.BtrCall(Operation.Open, posBlock, keyBuffer, KeyBufferLength, fileName, FileNameLen, 0)
             If StatusCode <> 0 Then
@@ -2081,7 +2081,7 @@ Public Class CRUD
             KeyBufferLength = CShort(keyBuffer.Length)
 
             fileName = System.Text.Encoding.ASCII.GetBytes(GetShortPath(filePath))
-            FileNameLen = CShort(dataBuffer.Length)
+            FileNameLen = CShort(fileName.Length)
 
             StatusCode = Native.BtrCall(Operation.Open, posBlock, keyBuffer, KeyBufferLength, fileName, FileNameLen, 0)
             If StatusCode <> 0 Then
@@ -2175,7 +2175,7 @@ Public Class CRUD
             KeyBufferLength = CShort(keyBuffer.Length)
 
             fileName = System.Text.Encoding.ASCII.GetBytes(GetShortPath(filePath))
-            FileNameLen = CShort(dataBuffer.Length)
+            FileNameLen = CShort(fileName.Length)
 
             StatusCode = Native.BtrCall(Operation.Open, posBlock, keyBuffer, KeyBufferLength, fileName, FileNameLen, 0)
             If StatusCode <> 0 Then
@@ -2338,7 +2338,7 @@ Public Class CRUD
             KeyBufferLength = CShort(keyBuffer.Length)
 
             fileName = System.Text.Encoding.ASCII.GetBytes(GetShortPath(filePath))
-            FileNameLen = CShort(dataBuffer.Length)
+            FileNameLen = CShort(fileName.Length)
 
             StatusCode = Native.BtrCall(Operation.Open, posBlock, keyBuffer, KeyBufferLength, fileName, FileNameLen, 0)
             If StatusCode <> 0 Then

@@ -433,7 +433,7 @@ Namespace Nativo
             Public nomecomm As Char()
 
         End Class
-        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Unicode)> _
+        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Ansi)> _
         Public Class chiave8
             <MarshalAs(UnmanagedType.ByValArray, SizeConst:=7)> _
             Public atc As Char()

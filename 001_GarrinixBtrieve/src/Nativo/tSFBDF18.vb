@@ -7,7 +7,7 @@ Namespace Nativo
 ''' data_agg at offset 119. Reordering or resizing any field shifts every later offset.
 ''' </summary>
 <StructLayout(LayoutKind.Sequential, Pack:=1)> _
-Public Class tSFBDF18
+Public Class Type_tsfbdf18
     Public keyfarm As Int32
     <MarshalAs(UnmanagedType.ByValTStr, sizeconst:=9)> Public minsan As String
     <MarshalAs(UnmanagedType.ByValTStr, sizeconst:=50)> Public nomecomm As String
