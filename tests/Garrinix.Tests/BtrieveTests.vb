@@ -96,7 +96,7 @@ Public Class BtrieveTests
 #End Region
 
     <Fact>
-    Public Sub InsertNativo_QueryNativo_e_withLimit()
+    Public Sub InsertNativo_QueryNativo_withLimit_e_QueryAnagpaz()
         Dim l As List(Of Type_anagpaz) = Nothing
         Assert.False(N.QueryNativo("", dir, "I", l, err))
         Assert.Contains("anagpaz BTR o TAB o TBx o STO o INI non trovata", err)
@@ -110,6 +110,9 @@ Public Class BtrieveTests
         Assert.Equal(29221.0, l(0).datan)
         Assert.True(N.QueryNativo_withLimit("", dir, "I", 1, 1, l, err), err)
         Assert.Equal("BIANCHI", S(l.Single().cognome))
+        Dim qa As IEnumerable(Of Anagpaz) = Nothing
+        Assert.True(Anagrafica.QueryAnagpaz(ddf, dir, qa, err), err)
+        Assert.Equal({"1 ROSSI", "2 BIANCHI", "3 VERDI"}, qa.Select(Function(a) a.codcli & " " & a.cognome))
     End Sub
 
     <Fact>
