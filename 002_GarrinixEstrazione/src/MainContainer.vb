@@ -29,7 +29,9 @@ Public Class MainContainer
     Private Sub QuickToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles QuickToolStripMenuItem.Click
         Dim frmI As New Quick
         frmI.MdiParent = Me
-        frmI.AutoSize = True
+        ' Mono sizes an AutoSize MDI child to its preferred size even when maximized, which leaves
+        ' the window empty, so the child is not AutoSize.
+        frmI.AutoSize = False
         frmI.AutoSizeMode = Windows.Forms.AutoSizeMode.GrowAndShrink
         frmI.WindowState = FormWindowState.Maximized
         frmI.Show()

@@ -294,8 +294,10 @@ Public Class Quick
 
         estrazioneQuick.DataFineEstrazione = dtpDataFineEstrazione.Value
 
-        EstraiQuick(dtpDataFineEstrazione.Value)
+        ' Dolore runs first: both runs save their named CSV to <DolorePathEstrazione>\<DoloreNomeFileNominale>.txt,
+        ' and that file is the Quick one.
         EstraiDolore(dtpDataFineEstrazione.Value)
+        EstraiQuick(dtpDataFineEstrazione.Value)
 
         ' This line also runs after a failed extraction, because EstraiQuick catches its own
         ' errors.

@@ -36,7 +36,7 @@ Public Class Workbook
             w.WriteElementString("ActiveSheet", NsX, ExcelWorkbook.ActiveSheetIndex.ToString)
             w.WriteEndElement()
 
-            w.WriteStartElement("Styles", NsSS)
+            w.WriteStartElement("", "Styles", NsSS)
             For Each s As WorksheetStyle In Styles
                 s.Write(w)
             Next

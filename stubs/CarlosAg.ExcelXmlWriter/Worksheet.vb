@@ -11,22 +11,22 @@ Public Class Worksheet
     End Sub
 
     Friend Sub Write(ByVal w As XmlWriter)
-        w.WriteStartElement("Worksheet", Workbook.NsSS)
-        w.WriteAttributeString("Name", Workbook.NsSS, Name)
-        w.WriteStartElement("Table", Workbook.NsSS)
+        w.WriteStartElement("", "Worksheet", Workbook.NsSS)
+        w.WriteAttributeString("ss", "Name", Workbook.NsSS, Name)
+        w.WriteStartElement("", "Table", Workbook.NsSS)
         For Each c As WorksheetColumn In Table.Columns
-            w.WriteStartElement("Column", Workbook.NsSS)
-            w.WriteAttributeString("Width", Workbook.NsSS, c.Width.ToString)
+            w.WriteStartElement("", "Column", Workbook.NsSS)
+            w.WriteAttributeString("ss", "Width", Workbook.NsSS, c.Width.ToString)
             w.WriteEndElement()
         Next
         For Each r As WorksheetRow In Table.Rows
-            w.WriteStartElement("Row", Workbook.NsSS)
+            w.WriteStartElement("", "Row", Workbook.NsSS)
             For Each cell As WorksheetCell In r.Cells
-                w.WriteStartElement("Cell", Workbook.NsSS)
-                If Not String.IsNullOrEmpty(cell.StyleID) Then w.WriteAttributeString("StyleID", Workbook.NsSS, cell.StyleID)
-                If cell.MergeAcross > 0 Then w.WriteAttributeString("MergeAcross", Workbook.NsSS, cell.MergeAcross.ToString)
-                w.WriteStartElement("Data", Workbook.NsSS)
-                w.WriteAttributeString("Type", Workbook.NsSS, "String")
+                w.WriteStartElement("", "Cell", Workbook.NsSS)
+                If Not String.IsNullOrEmpty(cell.StyleID) Then w.WriteAttributeString("ss", "StyleID", Workbook.NsSS, cell.StyleID)
+                If cell.MergeAcross > 0 Then w.WriteAttributeString("ss", "MergeAcross", Workbook.NsSS, cell.MergeAcross.ToString)
+                w.WriteStartElement("", "Data", Workbook.NsSS)
+                w.WriteAttributeString("ss", "Type", Workbook.NsSS, "String")
                 w.WriteString(If(cell.Data, ""))
                 w.WriteEndElement()
                 w.WriteEndElement()

@@ -25,24 +25,24 @@ Public Class WorksheetStyle
 
     Friend Sub Write(ByVal w As XmlWriter)
         Const ss As String = Workbook.NsSS
-        w.WriteStartElement("Style", ss)
-        w.WriteAttributeString("ID", ss, ID)
+        w.WriteStartElement("", "Style", ss)
+        w.WriteAttributeString("ss", "ID", ss, ID)
         If Alignment.Horizontal <> StyleHorizontalAlignment.Automatic OrElse Alignment.WrapText Then
-            w.WriteStartElement("Alignment", ss)
-            If Alignment.Horizontal <> StyleHorizontalAlignment.Automatic Then w.WriteAttributeString("Horizontal", ss, Alignment.Horizontal.ToString)
-            If Alignment.WrapText Then w.WriteAttributeString("WrapText", ss, "1")
+            w.WriteStartElement("", "Alignment", ss)
+            If Alignment.Horizontal <> StyleHorizontalAlignment.Automatic Then w.WriteAttributeString("ss", "Horizontal", ss, Alignment.Horizontal.ToString)
+            If Alignment.WrapText Then w.WriteAttributeString("ss", "WrapText", ss, "1")
             w.WriteEndElement()
         End If
-        w.WriteStartElement("Font", ss)
-        If Font.FontName IsNot Nothing Then w.WriteAttributeString("FontName", ss, Font.FontName)
-        If Font.Size > 0 Then w.WriteAttributeString("Size", ss, Font.Size.ToString(Globalization.CultureInfo.InvariantCulture))
-        If Font.Color IsNot Nothing Then w.WriteAttributeString("Color", ss, Font.Color)
-        If Font.Bold Then w.WriteAttributeString("Bold", ss, "1")
+        w.WriteStartElement("", "Font", ss)
+        If Font.FontName IsNot Nothing Then w.WriteAttributeString("ss", "FontName", ss, Font.FontName)
+        If Font.Size > 0 Then w.WriteAttributeString("ss", "Size", ss, Font.Size.ToString(Globalization.CultureInfo.InvariantCulture))
+        If Font.Color IsNot Nothing Then w.WriteAttributeString("ss", "Color", ss, Font.Color)
+        If Font.Bold Then w.WriteAttributeString("ss", "Bold", ss, "1")
         w.WriteEndElement()
         If Interior.Color IsNot Nothing OrElse Interior.Pattern <> StyleInteriorPattern.None Then
-            w.WriteStartElement("Interior", ss)
-            If Interior.Color IsNot Nothing Then w.WriteAttributeString("Color", ss, Interior.Color)
-            If Interior.Pattern <> StyleInteriorPattern.None Then w.WriteAttributeString("Pattern", ss, Interior.Pattern.ToString)
+            w.WriteStartElement("", "Interior", ss)
+            If Interior.Color IsNot Nothing Then w.WriteAttributeString("ss", "Color", ss, Interior.Color)
+            If Interior.Pattern <> StyleInteriorPattern.None Then w.WriteAttributeString("ss", "Pattern", ss, Interior.Pattern.ToString)
             w.WriteEndElement()
         End If
         w.WriteEndElement()
