@@ -41,17 +41,17 @@ Public Class BtrSQL
   Property IsToLoad_Esiti As Boolean
   Property IsToLoad_BDF01 As Boolean
 
-  Public ListaAnagpaz As IList(Of Type_anagpaz)
+  Public ListaAnagpaz As List(Of Type_anagpaz)
   ''' <summary>
   ''' Only this list exists before loading. The other lists stay Nothing until their loader runs.
   ''' </summary>
   Public ListaPrescriz As New List(Of Type_prescriz)
-  Public ListaEsenz As IList(Of Type_esenz)
-  Public ListaMisure As IList(Of Type_misure)
-  Public ListaProblemi As IList(Of Type_problemi)
-  Public ListaEsiti As IList(Of Type_esdat2)
-  Public ListaBDF As IList(Of Type_tsfbdf01)
-  Public ListaAnamnesi As IList(Of Type_anmp)
+  Public ListaEsenz As List(Of Type_esenz)
+  Public ListaMisure As List(Of Type_misure)
+  Public ListaProblemi As List(Of Type_problemi)
+  Public ListaEsiti As List(Of Type_esdat2)
+  Public ListaBDF As List(Of Type_tsfbdf01)
+  Public ListaAnamnesi As List(Of Type_anmp)
 
   Public ListaPrescrizioniRidotta As New List(Of rigaTerapieRidotta)
 

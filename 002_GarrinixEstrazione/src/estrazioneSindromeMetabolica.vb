@@ -3,7 +3,7 @@ Imports CarlosAg.ExcelXmlWriter
 Imports Garrinix.Btrieve
 Imports Garrinix.Sqlite
 Imports Garrinix.Btrieve.Nativo
-Imports Garrinix.Estrazione.garrinix.helper
+Imports Garrinix.helper
 
 ''' <summary>
 ''' Loads patients, enrolments and clinical data from the Garrinix files, builds one extraction
