@@ -142,11 +142,18 @@ Public Class BtrSQL
   End Sub
 
   ''' <summary>
-  ''' Only the patient registry is handled here. With toSQLIte and force both True, the registry
-  ''' is read from Btrieve twice, once here and once inside BTR2SQLite.
+  ''' Loads each table whose IsToLoad flag is set. Only the patient registry goes to SQLite here;
+  ''' with toSQLIte and force both True, it is read from Btrieve twice, once here and once inside BTR2SQLite.
   ''' </summary>
   Sub initListeFromBTR(force As Boolean, toSQLIte As Boolean)
-    Load(Tables.Anagpaz, force)
+    If IsToLoad_Anagpaz Then Load(Tables.Anagpaz, force)
+    If IsToLoad_Anamnesi Then Load(Tables.Anamnesi, force)
+    If IsToLoad_Prescriz Then Load(Tables.Prescriz, force)
+    If IsToLoad_Esenz Then Load(Tables.Esenz, force)
+    If IsToLoad_Misure Then Load(Tables.Misure, force)
+    If IsToLoad_Problemi Then Load(Tables.Problemi, force)
+    If IsToLoad_Esiti Then Load(Tables.Esiti, force)
+    If IsToLoad_BDF01 Then Load(Tables.BDF01, force)
 
     If toSQLIte Then
       BTR2SQLite(Tables.Anagpaz, force)

@@ -359,6 +359,7 @@ Public Class estrazioneSindromeMetabolica
 
                 dbModel.initListeFromBTR(True, My.Settings.useSQLIte)
             End With
+            CaricaDatiPazienti(SoloArruolati)
 
             EstraiDati(SoloArruolati, vbTab)
 
@@ -456,6 +457,7 @@ Public Class estrazioneSindromeMetabolica
 
                 dbModel.initListeFromBTR(True, My.Settings.useSQLIte)
             End With
+            CaricaDatiPazienti(SoloArruolati)
 
             EstraiDati(SoloArruolati, vbTab)
 
@@ -511,6 +513,30 @@ Public Class estrazioneSindromeMetabolica
         ' Garrinix directory and is overwritten each time.
         SalvaFileStatistica(m_directoryGarrinix & "\EXPORTS\SindromeMetabolica.xls", Quadrimestre)
 
+    End Sub
+
+    ''' <summary>
+    ''' dopo il caricamento delle tabelle: segna quelle caricate, prepara i farmaci da cercare e
+    ''' riempie l'elenco dei pazienti con i loro dati
+    ''' </summary>
+    Private Sub CaricaDatiPazienti(SoloArruolati As Boolean)
+        IsInitializedEsenzio = dbModel.IsLoadedEsenz
+        IsInitializedProblem = dbModel.IsLoadedProblemi
+        IsInitializedMisure = dbModel.IsLoadedMisure
+        IsInitializedAnamnesi = dbModel.IsLoadedAnamnesi
+        IsInitializedPrescriz = dbModel.IsLoadedPrescriz
+        IsInitializedEsdat2 = dbModel.IsLoadedEsiti
+        IsInitializedTSFBDF1 = dbModel.IsLoadedTSFBDF1
+
+        If My.Settings.AbilitaRicercaTrattamento Then
+            FarmsToSearchGlicemia = inizializzaATCWithBDF(My.Settings.IperglicemiaATC.Split(";").ToList)
+            FarmsToSearchHDL = inizializzaATCWithBDF(My.Settings.ColesterolemiaATC.Split(";").ToList)
+            FarmsToSearchIpertensione = inizializzaATCWithBDF(My.Settings.IpertensioneATC.Split(";").ToList)
+            FarmsToSearchTrigliceridi = inizializzaATCWithBDF(My.Settings.IpertrigliceridemiaATC.Split(";").ToList)
+        End If
+
+        PazientiLoadAnagrafica()
+        PazientiLoadDatiUtili(SoloArruolati, False, False, opzioniSM.presetRicerca.RicercaCompleta)
     End Sub
 
 #Region "PRIVATE ARRUOLAMENTI"
@@ -638,6 +664,7 @@ Public Class estrazioneSindromeMetabolica
 
         oSW.WriteLine("</ElencoAdesioneProgetti>")
         oSW.Close()
+        Return True
 
     End Function
     Private Sub impostaArruolamentoPazienti()
@@ -692,6 +719,7 @@ Public Class estrazioneSindromeMetabolica
 
         m_status = "Salvataggio file statistica XLS"
         RaiseEvent Status_Updated()
+        IO.Directory.CreateDirectory(IO.Path.Combine(m_directoryGarrinix, "EXPORTS"))
 
         Dim book As New Workbook()
         Dim sheet As Worksheet
@@ -1256,7 +1284,7 @@ Public Class estrazioneSindromeMetabolica
 
                     If esame.dataEsame < Me.DataFineEstrazione Then
                         Select Case esame.codiceEsame
-                            Case "gli1"
+                            Case "Gli1"
                                 ' The strict > keeps the most recent result for each code. If
                                 ' two results share a date, the first one met stays.
                                 If esame.dataEsame > .iperglicemia.data Then

@@ -16,7 +16,7 @@ Imports R = Garrinix.Btrieve.CRUD
 Public Class BtrieveTests
     Implements IDisposable
 
-    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "btr" & Guid.NewGuid().ToString("N"))
+    Friend ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "btr" & Guid.NewGuid().ToString("N"))
     Private ReadOnly ddf As String = Path.Combine(dir, "ddf")
     Private err As String
 
@@ -35,7 +35,7 @@ Public Class BtrieveTests
 
 #Region "Helpers"
     ''' <summary>Makes file nome for records of T; each key is "number:field+field...".</summary>
-    Private Sub Crea(Of T)(ByVal nome As String, ByVal ParamArray chiavi As String())
+    Friend Sub Crea(Of T)(ByVal nome As String, ByVal ParamArray chiavi As String())
         Dim spec As String = Marshal.SizeOf(GetType(T)).ToString()
         For Each c As String In chiavi
             For Each f As String In c.Split(":"c)(1).Split("+"c)
@@ -63,7 +63,7 @@ Public Class BtrieveTests
     End Function
 
     ''' <summary>A record with the given fields set: name, value, name, value...</summary>
-    Private Shared Function Rec(Of T As New)(ByVal ParamArray campi As Object()) As T
+    Friend Shared Function Rec(Of T As New)(ByVal ParamArray campi As Object()) As T
         Dim r As New T
         For i As Integer = 0 To campi.Length - 1 Step 2
             Dim fi = GetType(T).GetField(CStr(campi(i)))
@@ -78,7 +78,7 @@ Public Class BtrieveTests
         Return r
     End Function
 
-    Private Sub Inserisci(Of T)(ByVal ParamArray dati As T())
+    Friend Sub Inserisci(Of T)(ByVal ParamArray dati As T())
         For Each d As T In dati
             Assert.True(N.InsertNativo("", dir, "", d, err), err)
         Next
