@@ -105,11 +105,15 @@ Public Class SindromeMetabolica
 
     Private Sub SALVAARRUOLAMENTIToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SALVAARRUOLAMENTIToolStripMenuItem.Click
         If estrazioneSM Is Nothing Then Exit Sub
-        If estrazioneSM.SalvaArruolamenti() Then
-            StatusLabel1.Text = "Arruolamenti salvati: " & estrazioneSM.arruolamenti.Count
-        Else
-            MsgBox("Impossibile salvare gli arruolamenti")
-        End If
+        Try
+            If estrazioneSM.SalvaArruolamenti() Then
+                StatusLabel1.Text = "Arruolamenti salvati: " & estrazioneSM.arruolamenti.Count
+            Else
+                MsgBox("Impossibile salvare gli arruolamenti")
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
 #End Region

@@ -583,12 +583,15 @@ Public Class estrazioneSindromeMetabolica
             ' only be plain XML.
             Dim impostazioniXml As New XmlReaderSettings With {.DtdProcessing = DtdProcessing.Prohibit, .XmlResolver = Nothing}
 
-            Dim elenco As XDocument = XDocument.Load(XmlReader.Create(New System.IO.StreamReader(pathFileArruolamenti), impostazioniXml))
+            Dim elenco As XDocument = XDocument.Load(XmlReader.Create(oSR, impostazioniXml))
+            oSR.Close()
 
             testo = elenco.<ElencoAdesioneProgetti>.<Progetto>.<codcli>.Value
 
 
-            Dim codclienti As New XPath.XPathDocument(XmlReader.Create(New System.IO.StreamReader(pathFileArruolamenti), impostazioniXml))
+            oSR = New System.IO.StreamReader(pathFileArruolamenti)
+            Dim codclienti As New XPath.XPathDocument(XmlReader.Create(oSR, impostazioniXml))
+            oSR.Close()
 
             ' Create a navigator to query with XPath.           
             Dim nav As XPath.XPathNavigator = codclienti.CreateNavigator()

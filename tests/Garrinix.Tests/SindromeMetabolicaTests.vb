@@ -123,7 +123,10 @@ Public Class SindromeMetabolicaTests
         Dim sm = Estrazione()
         sm.arruolamenti.AddRange({12, 40})
         Assert.True(sm.SalvaArruolamenti())
-        Assert.Equal({12, 40}, Estrazione().arruolamenti)
+        sm = Estrazione()
+        sm.arruolamenti.Add(7)
+        Assert.True(sm.SalvaArruolamenti())
+        Assert.Equal({12, 40, 7}, Estrazione().arruolamenti)
     End Sub
 
     <Fact>
