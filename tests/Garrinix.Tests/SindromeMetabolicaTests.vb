@@ -73,10 +73,9 @@ Public Class SindromeMetabolicaTests
         Paziente(1, "M", 110, 150, 95, 200, 130, 35)
         Paziente(2, "F", 80, 120, 80, 100, 90, 60)
         b.Inserisci(BtrieveTests.Rec(Of Type_esenz)("codcli", 1, "codpat1", 1, "numesticket1", "013"))
-        b.Inserisci(BtrieveTests.Rec(Of Type_tsfbdf01)("keyfarm", 10, "atc", "C09AA05", "nomecomm", "TRIATEC"))
-        b.Inserisci(BtrieveTests.Rec(Of Type_prescriz)("Codcli", 1, "Data", oggi - 10, "Tipo", "F", "KeyFarm", 10, "Dex", "TRIATEC"))
+        b.Inserisci(BtrieveTests.Rec(Of Type_tsfbdf01)("keyfarm", 10, "atc", "C02AC01", "nomecomm", "CATAPRESAN"))
+        b.Inserisci(BtrieveTests.Rec(Of Type_prescriz)("Codcli", 1, "Data", oggi - 10, "Tipo", "F", "KeyFarm", 10, "Dex", "CATAPRESAN"))
         Impostazioni("AbilitaRicercaTrattamento") = True
-        Impostazioni("IpertensioneATC") = "C02;C09"
         Dim sm = Estrazione()
         Try
             Elabora(Sub() sm.ElaboraStatistica(False, 2))
