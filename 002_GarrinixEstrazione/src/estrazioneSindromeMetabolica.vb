@@ -3,7 +3,7 @@ Imports CarlosAg.ExcelXmlWriter
 Imports Garrinix.Btrieve
 Imports Garrinix.Sqlite
 Imports Garrinix.Btrieve.Nativo
-Imports Garrinix.Estrazione.garrinix.helper
+Imports Garrinix.helper
 
 ''' <summary>
 ''' Loads patients, enrolments and clinical data from the Garrinix files, builds one extraction
@@ -359,6 +359,7 @@ Public Class estrazioneSindromeMetabolica
 
                 dbModel.initListeFromBTR(True, My.Settings.useSQLIte)
             End With
+            CaricaDatiPazienti(SoloArruolati)
 
             EstraiDati(SoloArruolati, vbTab)
 
@@ -456,6 +457,7 @@ Public Class estrazioneSindromeMetabolica
 
                 dbModel.initListeFromBTR(True, My.Settings.useSQLIte)
             End With
+            CaricaDatiPazienti(SoloArruolati)
 
             EstraiDati(SoloArruolati, vbTab)
 
@@ -513,6 +515,30 @@ Public Class estrazioneSindromeMetabolica
 
     End Sub
 
+    ''' <summary>
+    ''' dopo il caricamento delle tabelle: segna quelle caricate, prepara i farmaci da cercare e
+    ''' riempie l'elenco dei pazienti con i loro dati
+    ''' </summary>
+    Private Sub CaricaDatiPazienti(SoloArruolati As Boolean)
+        IsInitializedEsenzio = dbModel.IsLoadedEsenz
+        IsInitializedProblem = dbModel.IsLoadedProblemi
+        IsInitializedMisure = dbModel.IsLoadedMisure
+        IsInitializedAnamnesi = dbModel.IsLoadedAnamnesi
+        IsInitializedPrescriz = dbModel.IsLoadedPrescriz
+        IsInitializedEsdat2 = dbModel.IsLoadedEsiti
+        IsInitializedTSFBDF1 = dbModel.IsLoadedTSFBDF1
+
+        If My.Settings.AbilitaRicercaTrattamento Then
+            FarmsToSearchGlicemia = inizializzaATCWithBDF(My.Settings.IperglicemiaATC.Split(";").ToList)
+            FarmsToSearchHDL = inizializzaATCWithBDF(My.Settings.ColesterolemiaATC.Split(";").ToList)
+            FarmsToSearchIpertensione = inizializzaATCWithBDF(My.Settings.IpertensioneATC.Split(";").ToList)
+            FarmsToSearchTrigliceridi = inizializzaATCWithBDF(My.Settings.IpertrigliceridemiaATC.Split(";").ToList)
+        End If
+
+        PazientiLoadAnagrafica()
+        PazientiLoadDatiUtili(SoloArruolati, False, False, opzioniSM.presetRicerca.RicercaCompleta)
+    End Sub
+
 #Region "PRIVATE ARRUOLAMENTI"
     Private Sub ArruolaPaziente(codcli As Integer, Arruola As Boolean)
         For i As Integer = 0 To pazienti.Count - 1
@@ -557,12 +583,15 @@ Public Class estrazioneSindromeMetabolica
             ' only be plain XML.
             Dim impostazioniXml As New XmlReaderSettings With {.DtdProcessing = DtdProcessing.Prohibit, .XmlResolver = Nothing}
 
-            Dim elenco As XDocument = XDocument.Load(XmlReader.Create(New System.IO.StreamReader(pathFileArruolamenti), impostazioniXml))
+            Dim elenco As XDocument = XDocument.Load(XmlReader.Create(oSR, impostazioniXml))
+            oSR.Close()
 
             testo = elenco.<ElencoAdesioneProgetti>.<Progetto>.<codcli>.Value
 
 
-            Dim codclienti As New XPath.XPathDocument(XmlReader.Create(New System.IO.StreamReader(pathFileArruolamenti), impostazioniXml))
+            oSR = New System.IO.StreamReader(pathFileArruolamenti)
+            Dim codclienti As New XPath.XPathDocument(XmlReader.Create(oSR, impostazioniXml))
+            oSR.Close()
 
             ' Create a navigator to query with XPath.           
             Dim nav As XPath.XPathNavigator = codclienti.CreateNavigator()
@@ -638,6 +667,7 @@ Public Class estrazioneSindromeMetabolica
 
         oSW.WriteLine("</ElencoAdesioneProgetti>")
         oSW.Close()
+        Return True
 
     End Function
     Private Sub impostaArruolamentoPazienti()
@@ -692,6 +722,7 @@ Public Class estrazioneSindromeMetabolica
 
         m_status = "Salvataggio file statistica XLS"
         RaiseEvent Status_Updated()
+        IO.Directory.CreateDirectory(IO.Path.Combine(m_directoryGarrinix, "EXPORTS"))
 
         Dim book As New Workbook()
         Dim sheet As Worksheet
@@ -1256,7 +1287,7 @@ Public Class estrazioneSindromeMetabolica
 
                     If esame.dataEsame < Me.DataFineEstrazione Then
                         Select Case esame.codiceEsame
-                            Case "gli1"
+                            Case "Gli1"
                                 ' The strict > keeps the most recent result for each code. If
                                 ' two results share a date, the first one met stays.
                                 If esame.dataEsame > .iperglicemia.data Then
