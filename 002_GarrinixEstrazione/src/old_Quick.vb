@@ -293,6 +293,7 @@ Public Class Quick
         estrazioneQuick.DataInizioEstrazione = dtpDataFineEstrazione.Value.AddDays(-365)
 
         estrazioneQuick.DataFineEstrazione = dtpDataFineEstrazione.Value
+        estrazioneQuick.NomeMedico = m_NomeCognomeMedico
 
         ' Dolore runs first: both runs save their named CSV to <DolorePathEstrazione>\<DoloreNomeFileNominale>.txt,
         ' and that file is the Quick one.
