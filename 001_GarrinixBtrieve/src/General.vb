@@ -370,7 +370,7 @@ Public Class General
         Try
             Dim tmp As New List(Of String)
             oDDF = New BtLib.Ddf(directoryDDF)
-            For i As Integer = 0 To oDDF.TableCount
+            For i As Integer = 0 To oDDF.TableCount - 1
                 tmp.Add(oDDF.TableNames(i))
             Next
             ' Order By on strings uses the default string comparer, which is culture-sensitive.

@@ -248,6 +248,9 @@ Public Class BtrieveTests
         Dim q As IEnumerable(Of is_arc01) = Nothing
         Assert.True(R.QueryIs_arc01(ddf, dir, "", q, err), err)
         Assert.Equal({"S1", "S2"}, q.Select(Function(i) i.codsiss))
+        Dim tavole As List(Of String) = Nothing
+        Assert.True(Garrinix.Btrieve.General.LeggiTavoleDaDDF(ddf, tavole, err), err)
+        Assert.Equal(9, tavole.Count)
         Assert.True(R.QueryIs_arc01WhereCodsiss(ddf, dir, "", " S1 ", q, err), err)
         Assert.Equal({"VISITA", "45291", "89.7", (Now.Date.ToOADate() - 10).ToString()}, {q.Single().descrizione, q.Single().data_fine, q.Single().nomenclatore, q.Single().data_agg})
 
