@@ -27,6 +27,7 @@ Namespace Global.Garrinix.Sqlite
         ''' </summary>
         Public Function connectToDB() As Boolean
             Try
+                If Not IO.Directory.Exists(m_pathDB) Then Return False
                 If m_connection Is Nothing Then
                     Dim cs As New SqliteConnectionStringBuilder With {.DataSource = IO.Path.Combine(m_pathDB, m_nameDB)}
                     m_connection = New SqliteConnection(cs.ToString)
