@@ -82,6 +82,7 @@ Public Class Quick
             ' shows the message and the tables are not added.
             ds.Tables.Add(dta)
             ds.Tables.Add(dtp)
+            Info_fromGarrinixIni(My.Settings.PathGarrinixINI)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

@@ -133,6 +133,7 @@ Public Class EstrazioneTests
 
     <Fact>
     Public Sub Avvio_finestra_principale_con_menu_che_apre_Quick()
+        Impostazione("PathGarrinixINI", dir)
         Dim main As New MainContainer
         main.Show()
         Assert.Equal("Tool Estrazione dati Garrinix", main.Text)
@@ -147,28 +148,32 @@ Public Class EstrazioneTests
     End Sub
 
     ''' <summary>
-    ''' The Quick run as the Quick window makes it: one row of the 51 CampiQuick columns per patient.
-    ''' Rules it rests on: problems, measures and therapies of the last 12 months (an open problem
-    ''' counts, one closed before the window does not), the latest non-zero value of each measure, the
-    ''' latest result of each exam, the latest prescription of each ATC group (A10BA holds A10BA02).
+    ''' The Quick run from a newly opened Quick window (no OPZIONI first), then "Esporta CSV": one row
+    ''' of the 51 CampiQuick columns per patient, the doctor's name from garrinix.ini in the Medico
+    ''' column. Rules it rests on: problems, measures and therapies of the last 12 months (an open
+    ''' problem counts, one closed before the window does not), the latest non-zero value of each
+    ''' measure, the latest result of each exam, the latest prescription of each ATC group (A10BA
+    ''' holds A10BA02).
     ''' </summary>
     <Fact>
     Public Sub Quick_righe_CSV_per_paziente()
-        Dim q As New estrazioneQuick(dir)
-        q.inizializza(False)
-        q.DataFineEstrazione = fine : q.DataInizioEstrazione = fine.AddDays(-365)
-        q.DataInizioRicercaProblemi = fine.AddMonths(-12) : q.DataInizioRicercaTerapie = fine.AddMonths(-12)
-        q.DataInizioRicercaMisure = q.DataInizioRicercaProblemi
-        q.RiempieElencoPazienti() : q.PreparaDati() : q.EstraiDati(";")
-        Dim file As String = Path.Combine(dir, "quick.txt")
-        q.SalvaFileCsvNominale(file, ";", True)
+        For Each nome In {"PathGarrinixINI", "DolorePathEstrazione", "QuickPathEstrazione"}
+            Impostazione(nome, dir)
+        Next
+        Dim f As New Quick
+        f.Show()
+        ' Under Mono the Dolore run's Excel files can't be opened after saving: its error box is closed.
+        Dim chiudi As New Timer With {.Interval = 100, .Enabled = True}
+        AddHandler chiudi.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList().ForEach(Sub(x) x.Close())
+        Trova(Of Button)(f, "btEstrazioneQuick").PerformClick()
+        chiudi.Dispose()
+        Trova(Of Button)(f, "btSalvaCSV").PerformClick()
 
-        Dim righe As String() = System.IO.File.ReadAllLines(file)
-        Assert.Equal(String.Join(";", q.getHeaderNominale()), righe(0))
+        Dim righe As String() = System.IO.File.ReadAllLines(Path.Combine(dir, "Quick_Diabete.txt"))
         Assert.Equal(4, righe.Length)
         Assert.All(righe, Sub(r) Assert.Equal(51, r.Split(";"c).Length))
         Dim rossi As String() = righe.Single(Function(r) r.Contains("ROSSI")).Split(";"c)
-        Assert.Equal({"", G(0), "RSSMRA50E10H501X", "MARIO", "ROSSI", "10/05/1950", "M", "SI", G(3650)}, rossi.Take(9))
+        Assert.Equal({"DOTT. MARIO BIANCHI", G(0), "RSSMRA50E10H501X", "MARIO", "ROSSI", "10/05/1950", "M", "SI", G(3650)}, rossi.Take(9))
         Assert.Equal({"130", G(30), "85", G(30), "175", G(200), "78", G(30), "100", G(200)}, rossi.Skip(9).Take(10))
         Assert.Equal({"210", G(40), "", "", "", "", "", "", "", "", "130", G(40), (7.2D).ToString(), G(40)}, rossi.Skip(19).Take(14))
         Assert.Equal({"", "", "METFORALMIN 850", G(60), "", ""}, rossi.Skip(35).Take(6))
