@@ -88,8 +88,8 @@ Public Class EFMetadataTests
         Assert.Contains("LTRIM(RTRIM([Extent1].[nomecomm]))", testo)
     End Sub
 
-    ' Every entity set of the four contexts maps to its table; the function imports of the BTR
-    ' context are in its model.
+    ' Every entity set of the four contexts maps to its table (a BTR or BDF table named after its
+    ' entity type); the function imports of the BTR context are in its model.
     <Fact>
     Public Sub TuttiGliInsiemi_DiventanoSql()
         Dim contesti = {Contesto("SetModelConnection", "", "model"), Contesto("SetCatalogoConnection", "CAT1", "modelCatalogo"),
@@ -97,7 +97,10 @@ Public Class EFMetadataTests
         Dim insiemi = 0
         For Each c In contesti
             For Each p In c.GetType().GetProperties().Where(Function(x) x.PropertyType.IsGenericType AndAlso x.PropertyType.GetGenericTypeDefinition() Is GetType(ObjectSet(Of )))
-                Assert.StartsWith("SELECT", Sql(p.GetValue(c, Nothing)))
+                Dim testo = Sql(p.GetValue(c, Nothing))
+                Assert.StartsWith("SELECT", testo)
+                ' The BTR and BDF tables carry their entity types' names, not their sets' (ageapps, tSFBDF10s).
+                If c IsNot contesti(0) AndAlso c IsNot contesti(1) Then Assert.Contains("FROM [dbo].[" & p.PropertyType.GetGenericArguments()(0).Name & "] AS", testo)
                 insiemi += 1
             Next
         Next
