@@ -17,6 +17,20 @@ Partial Public Class BTR
     ''' </summary>
     Protected general As New General
 
+    ''' <summary>general's context and connection under the plain names that BTR.2 and Freenet use.</summary>
+    Protected Property modelBTR As EntitiesIATROSBTR
+        Get
+            Return general.modelBTR
+        End Get
+        Set(value As EntitiesIATROSBTR)
+            general.modelBTR = value
+        End Set
+    End Property
+
+    Protected Sub SetBTRConnection(ByVal idGarrinixBTR As String)
+        general.SetBTRConnection(idGarrinixBTR)
+    End Sub
+
 #Region "Generic"
     <ComVisible(False)>
     Public Function TruncateGeneric(idGarrinixBTR As String, nomeTabella As String, ByRef errore As String) As Boolean

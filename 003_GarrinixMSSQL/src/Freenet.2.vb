@@ -46,7 +46,7 @@ Partial Public Class Freenet
 
         ' A String compared with = Nothing is also true when it is empty, so an empty ticket
         ' number adds no esenzione element at all.
-        tmpstring = General.btrTrim(numesticket)
+        tmpstring = btrTrim(numesticket)
         If tmpstring = Nothing Then Exit Sub
         'verifico reg
         If codreg = Nothing Then Exit Sub
@@ -67,7 +67,7 @@ Partial Public Class Freenet
 
         childxel = New XElement(xNameDescrizioneEsenzione)
         qTabmRare = queryTabMRare
-        childxel.Add(General.btrTrim(qTabmRare.descrizione))
+        childxel.Add(btrTrim(qTabmRare.descrizione))
         xel.Add(childxel)
 
         childxel = New XElement(xNameDataScadenza)
@@ -149,18 +149,18 @@ Partial Public Class Freenet
                 querystring = "Select * from tSFBDF01 where keyfarm = " & queryraf.KeyFarm.ToString
                 querySFBDF01 = general.modelBDF.ExecuteStoreQuery(Of tSFBDF01)(querystring).FirstOrDefault
                 If querySFBDF01 IsNot Nothing Then
-                    querySFBDF01minsan = General.btrTrim(querySFBDF01.minsan)
+                    querySFBDF01minsan = btrTrim(querySFBDF01.minsan)
                 End If
 
                 ' The ATC description is looked up only when the drug key matched a tSFBDF01 row.
                 If querySFBDF01 IsNot Nothing Then
 
-                    querystring = "Select * from tSFBDF04 where codatc = '" & General.btrTrim(queryraf.ATC).ToString & "'"
+                    querystring = "Select * from tSFBDF04 where codatc = '" & btrTrim(queryraf.ATC).ToString & "'"
                     querySfbdf04 = general.modelBDF.ExecuteStoreQuery(Of tSFBDF04)(querystring).FirstOrDefault
 
                     If querySfbdf04 IsNot Nothing Then
 
-                        querySfbdf04dexatc = General.btrTrim(querySfbdf04.dexatc)
+                        querySfbdf04dexatc = btrTrim(querySfbdf04.dexatc)
 
                     End If
 
@@ -169,7 +169,7 @@ Partial Public Class Freenet
                 childxel = New XElement(xNameAllergia)
 
                 xel = New XElement(xNameCodiceAtc)
-                xel.Add(General.btrTrim(queryraf.ATC))
+                xel.Add(btrTrim(queryraf.ATC))
                 childxel.Add(xel)
 
                 xel = New XElement(xNameCodiceAic)
@@ -194,7 +194,7 @@ Partial Public Class Freenet
                 childxel.Add(xel)
 
                 xel = New XElement(xNameNote)
-                xel.Add(General.btrTrim(queryraf.dex))
+                xel.Add(btrTrim(queryraf.dex))
                 childxel.Add(xel)
 
 
@@ -236,7 +236,7 @@ Partial Public Class Freenet
                 childxel.Add(xel)
 
                 xel = New XElement(xNameNote)
-                xel.Add(General.btrTrim(queryra.dex))
+                xel.Add(btrTrim(queryra.dex))
                 childxel.Add(xel)
 
                 xel = childxel
@@ -253,7 +253,7 @@ Partial Public Class Freenet
             If ex.InnerException IsNot Nothing Then
                 errore = errore & " " & ex.InnerException.Message
             End If
-            General.ScriviLog(errore)
+            ScriviLog(errore)
         End Try
 
     End Function
@@ -339,7 +339,7 @@ Partial Public Class Freenet
 
             'mi scorro i record e me li tratto a seconda del tipo...
             For Each qpres In queryprescrizList
-                qtype = General.btrTrim(qpres.Tipo)
+                qtype = btrTrim(qpres.Tipo)
 
                 ' Lab prescriptions ("E") can expand to many prestazione elements, so the root is
                 ' passed in and they are added directly to it. The other types return one element
@@ -404,7 +404,7 @@ Partial Public Class Freenet
             If ex.InnerException IsNot Nothing Then
                 errore = errore & " " & ex.InnerException.Message
             End If
-            General.ScriviLog(errore)
+            ScriviLog(errore)
         End Try
 
     End Function
@@ -422,7 +422,7 @@ Partial Public Class Freenet
             ' "x" & Chr(160) & "y" & Chr(160) & "2 al dì" gives "2 al dì". With no such character
             ' the dosage is "".
             cdet = Chr(160)
-            tmpstring = General.btrTrim(r.Dex)
+            tmpstring = btrTrim(r.Dex)
             posologia = ""
 
             If tmpstring.Contains(cdet) = True Then
@@ -444,7 +444,7 @@ Partial Public Class Freenet
             Catch
 
             End Try
-            General.ScriviLog(errore)
+            ScriviLog(errore)
         End Try
     End Function
 #End Region
@@ -527,11 +527,11 @@ Partial Public Class Freenet
             ' When the drug key has no match, aic, nomecom and posologia stay Nothing. Adding
             ' Nothing to an XElement adds no content, so those elements come out empty.
             If rectSFBDF01 IsNot Nothing Then
-                aic = General.btrTrim(rectSFBDF01.minsan)
+                aic = btrTrim(rectSFBDF01.minsan)
 
                 ' The description is trade name and pharmaceutical form joined by "*", e.g.
                 ' "nome*forma".
-                nomecom = General.btrTrim(rectSFBDF01.nomecomm) & "*" & General.btrTrim(rectSFBDF01.formafarm)
+                nomecom = btrTrim(rectSFBDF01.nomecomm) & "*" & btrTrim(rectSFBDF01.formafarm)
                 If QueryPrestazionePosologia(r, rectSFBDF01, posologia, errore) = False Then
                     Throw New Exception(errore)
                 End If
@@ -540,7 +540,7 @@ Partial Public Class Freenet
             'NoteCuf deve essere valorizzato cosi ( classe urgente n:ricetta devo togliere la U e la barra 
             'per renderlo quindi conforme allo standard xsd
 
-            querytmpstring = General.btrTrim(r.NoteCuf)
+            querytmpstring = btrTrim(r.NoteCuf)
             If querytmpstring <> "" Then
 
 
@@ -548,11 +548,11 @@ Partial Public Class Freenet
                 ' 3, so the character at index 2 is skipped. For example, "AB/123" gives classe
                 ' "AB" and notaaifa "123". With exactly three characters the note is empty. With
                 ' fewer than three, urgente stays Nothing and its element is written empty.
-                classe = Left(General.btrTrim(r.NoteCuf), 2)
-                querytmpstring = General.btrTrim(r.NoteCuf)
+                classe = Left(btrTrim(r.NoteCuf), 2)
+                querytmpstring = btrTrim(r.NoteCuf)
                 If querytmpstring.Length >= 3 Then
 
-                    urgente = General.btrTrim(r.NoteCuf).Substring(3)
+                    urgente = btrTrim(r.NoteCuf).Substring(3)
                 End If
 
             End If
@@ -633,27 +633,27 @@ Partial Public Class Freenet
 
             'urgente
             xel = New XElement(xNameUrgente)
-            xel.Add(General.btrTrim(r.Urgente))
+            xel.Add(btrTrim(r.Urgente))
 
             queryxel.Add(xel)
 
             'codice esenzione
 
             xel = New XElement(xNameCodiceEsenzione)
-            xel.Add(General.btrTrim(r.NumTicket))
+            xel.Add(btrTrim(r.NumTicket))
             queryxel.Add(xel)
 
             'codice icd9 DIAGNOSI
             xel = New XElement(xNameCodiceICD9)
             ' The diagnosis code "XXXXXXX" is sent as empty. Any other code is sent trimmed.
-            xel.Add(IIf(General.btrTrim(r.CodPat) = "XXXXXXX", "", General.btrTrim(r.CodPat)))
+            xel.Add(IIf(btrTrim(r.CodPat) = "XXXXXXX", "", btrTrim(r.CodPat)))
             queryxel.Add(xel)
 
             'decrizione Diagnosi
 
 
             xel = New XElement(xNameDescrizioneDiagnosi)
-            xel.Add(General.btrTrim(r.Diagnosi))
+            xel.Add(btrTrim(r.Diagnosi))
             queryxel.Add(xel)
 
             'data risultato NON IN PRESTAZIONI FARMACOLOGICHE
@@ -695,7 +695,7 @@ Partial Public Class Freenet
             Catch
 
             End Try
-            General.ScriviLog(errore)
+            ScriviLog(errore)
         End Try
     End Function
 
@@ -756,7 +756,7 @@ Partial Public Class Freenet
             Catch
 
             End Try
-            General.ScriviLog(errore)
+            ScriviLog(errore)
         End Try
     End Function
 

@@ -34,66 +34,66 @@ Partial Public Class Freenet
 
         Dim listaCodici As New List(Of String)
 
-        listaCodici.Add(General.btrTrim(esdr.vetcodes1))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes2))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes3))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes4))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes5))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes6))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes7))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes8))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes9))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes10))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes11))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes12))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes13))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes14))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes15))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes16))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes17))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes18))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes19))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes20))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes21))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes22))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes23))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes24))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes25))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes26))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes27))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes28))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes29))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes30))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes31))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes32))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes33))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes34))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes35))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes36))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes37))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes38))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes39))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes40))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes41))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes42))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes43))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes44))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes45))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes46))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes47))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes48))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes49))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes50))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes51))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes52))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes53))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes54))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes55))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes56))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes57))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes58))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes59))
-        listaCodici.Add(General.btrTrim(esdr.vetcodes60))
+        listaCodici.Add(btrTrim(esdr.vetcodes1))
+        listaCodici.Add(btrTrim(esdr.vetcodes2))
+        listaCodici.Add(btrTrim(esdr.vetcodes3))
+        listaCodici.Add(btrTrim(esdr.vetcodes4))
+        listaCodici.Add(btrTrim(esdr.vetcodes5))
+        listaCodici.Add(btrTrim(esdr.vetcodes6))
+        listaCodici.Add(btrTrim(esdr.vetcodes7))
+        listaCodici.Add(btrTrim(esdr.vetcodes8))
+        listaCodici.Add(btrTrim(esdr.vetcodes9))
+        listaCodici.Add(btrTrim(esdr.vetcodes10))
+        listaCodici.Add(btrTrim(esdr.vetcodes11))
+        listaCodici.Add(btrTrim(esdr.vetcodes12))
+        listaCodici.Add(btrTrim(esdr.vetcodes13))
+        listaCodici.Add(btrTrim(esdr.vetcodes14))
+        listaCodici.Add(btrTrim(esdr.vetcodes15))
+        listaCodici.Add(btrTrim(esdr.vetcodes16))
+        listaCodici.Add(btrTrim(esdr.vetcodes17))
+        listaCodici.Add(btrTrim(esdr.vetcodes18))
+        listaCodici.Add(btrTrim(esdr.vetcodes19))
+        listaCodici.Add(btrTrim(esdr.vetcodes20))
+        listaCodici.Add(btrTrim(esdr.vetcodes21))
+        listaCodici.Add(btrTrim(esdr.vetcodes22))
+        listaCodici.Add(btrTrim(esdr.vetcodes23))
+        listaCodici.Add(btrTrim(esdr.vetcodes24))
+        listaCodici.Add(btrTrim(esdr.vetcodes25))
+        listaCodici.Add(btrTrim(esdr.vetcodes26))
+        listaCodici.Add(btrTrim(esdr.vetcodes27))
+        listaCodici.Add(btrTrim(esdr.vetcodes28))
+        listaCodici.Add(btrTrim(esdr.vetcodes29))
+        listaCodici.Add(btrTrim(esdr.vetcodes30))
+        listaCodici.Add(btrTrim(esdr.vetcodes31))
+        listaCodici.Add(btrTrim(esdr.vetcodes32))
+        listaCodici.Add(btrTrim(esdr.vetcodes33))
+        listaCodici.Add(btrTrim(esdr.vetcodes34))
+        listaCodici.Add(btrTrim(esdr.vetcodes35))
+        listaCodici.Add(btrTrim(esdr.vetcodes36))
+        listaCodici.Add(btrTrim(esdr.vetcodes37))
+        listaCodici.Add(btrTrim(esdr.vetcodes38))
+        listaCodici.Add(btrTrim(esdr.vetcodes39))
+        listaCodici.Add(btrTrim(esdr.vetcodes40))
+        listaCodici.Add(btrTrim(esdr.vetcodes41))
+        listaCodici.Add(btrTrim(esdr.vetcodes42))
+        listaCodici.Add(btrTrim(esdr.vetcodes43))
+        listaCodici.Add(btrTrim(esdr.vetcodes44))
+        listaCodici.Add(btrTrim(esdr.vetcodes45))
+        listaCodici.Add(btrTrim(esdr.vetcodes46))
+        listaCodici.Add(btrTrim(esdr.vetcodes47))
+        listaCodici.Add(btrTrim(esdr.vetcodes48))
+        listaCodici.Add(btrTrim(esdr.vetcodes49))
+        listaCodici.Add(btrTrim(esdr.vetcodes50))
+        listaCodici.Add(btrTrim(esdr.vetcodes51))
+        listaCodici.Add(btrTrim(esdr.vetcodes52))
+        listaCodici.Add(btrTrim(esdr.vetcodes53))
+        listaCodici.Add(btrTrim(esdr.vetcodes54))
+        listaCodici.Add(btrTrim(esdr.vetcodes55))
+        listaCodici.Add(btrTrim(esdr.vetcodes56))
+        listaCodici.Add(btrTrim(esdr.vetcodes57))
+        listaCodici.Add(btrTrim(esdr.vetcodes58))
+        listaCodici.Add(btrTrim(esdr.vetcodes59))
+        listaCodici.Add(btrTrim(esdr.vetcodes60))
 
         Dim newLista As New List(Of String)
 
@@ -147,21 +147,21 @@ Partial Public Class Freenet
             Dim rsEsLab = (From es In general.modelBTR.ExecuteStoreQuery(Of EsLab)(vetcodes, codiceGarrinix)).FirstOrDefault
 
             If rsEsLab IsNot Nothing Then
-                Dim dexes As String = General.btrTrim(rsEsLab.DexEs)
-                Dim codNaz As String = General.btrTrim(rsEsLab.CodNaz)
+                Dim dexes As String = btrTrim(rsEsLab.DexEs)
+                Dim codNaz As String = btrTrim(rsEsLab.CodNaz)
                 Dim valore As String = ""
                 Dim data As String = ""
 
                 ' A result date and value are sent only for status "R" with a non-blank Esito;
                 ' otherwise both are empty strings.
-                If General.btrTrim(resEsdat1.Status) = "R" And General.btrTrim(resEsdat1.Esito) <> "" Then
+                If btrTrim(resEsdat1.Status) = "R" And btrTrim(resEsdat1.Esito) <> "" Then
                     ' IIf evaluates both branches, so Datareg is converted even when the empty
                     ' string is chosen, and a serial outside the OLE Automation range throws
                     ' here.
                     data = IIf(r.Data <> 0,
                                     Date.FromOADate(resEsdat1.Datareg).ToString("yyyyMMdd"),
                                         "")
-                    valore = General.btrTrim(resEsdat1.Esito)
+                    valore = btrTrim(resEsdat1.Esito)
                 End If
 
                 ' A date of 0 is sent as an empty string, otherwise as yyyyMMdd. The ICD9
@@ -174,10 +174,10 @@ Partial Public Class Freenet
                                         New XElement(xqta, "1"),
                                         New XElement(xcodiceprestazione, New XAttribute(xtipo, ""), codNaz),
                                         New XElement(xdescrizione, dexes),
-                                        New XElement(xflagUBDP, General.btrTrim(r.Urgente)),
-                                        New XElement(xcodiceEsenzione, General.btrTrim(r.NumTicket)),
-                                        New XElement(xcodiceicd9, IIf(General.btrTrim(r.CodPat) = "XXXXXXX", "", General.btrTrim(r.CodPat))),
-                                        New XElement(xdescrizioneDiagnosi, General.btrTrim(r.Diagnosi)),
+                                        New XElement(xflagUBDP, btrTrim(r.Urgente)),
+                                        New XElement(xcodiceEsenzione, btrTrim(r.NumTicket)),
+                                        New XElement(xcodiceicd9, IIf(btrTrim(r.CodPat) = "XXXXXXX", "", btrTrim(r.CodPat))),
+                                        New XElement(xdescrizioneDiagnosi, btrTrim(r.Diagnosi)),
                                         New XElement(xdatarisultato, data),
                                         New XElement(xrisultato, valore),
                                         New XElement(xlab),
@@ -189,7 +189,7 @@ Partial Public Class Freenet
                 Dim listaCodici As New List(Of String)
                 ' A composite exam ("S" after trimming, any case) reports its component codes.
                 ' Any other exam reports itself as its only analita.
-                If General.btrTrim(rsEsLab.Composto).ToUpper = "S" Then
+                If btrTrim(rsEsLab.Composto).ToUpper = "S" Then
                     listaCodici = get_ListaComponentiEsameComposto(rsEsLab)
                 Else
                     listaCodici.Add(codiceGarrinix)
@@ -211,18 +211,18 @@ Partial Public Class Freenet
                     Dim rsEsdat2 = (From es In general.modelBTR.ExecuteStoreQuery(Of esdat2)(vetcodesLab, codice)).FirstOrDefault
                     If rsEsdat2 IsNot Nothing Then
                         ' Rows valued "I" produce no analita.
-                        If General.btrTrim(rsEsdat2.Valutazione) <> "I" Then
+                        If btrTrim(rsEsdat2.Valutazione) <> "I" Then
 
                             Dim vetcodesLab1 As String = "Select * from EsLab where CodEs={0}"
 
-                            rsEsLab = (From es In general.modelBTR.ExecuteStoreQuery(Of EsLab)(vetcodesLab1, General.btrTrim(rsEsdat2.Codes))).FirstOrDefault
+                            rsEsLab = (From es In general.modelBTR.ExecuteStoreQuery(Of EsLab)(vetcodesLab1, btrTrim(rsEsdat2.Codes))).FirstOrDefault
 
                             ' When the component is missing from EsLab, the code and
                             ' description from the previous lookup carry over into this
                             ' analita.
                             If rsEsLab IsNot Nothing Then
-                                dexes = General.btrTrim(rsEsLab.DexEs)
-                                codNaz = General.btrTrim(rsEsLab.CodNaz)
+                                dexes = btrTrim(rsEsLab.DexEs)
+                                codNaz = btrTrim(rsEsLab.CodNaz)
                             End If
 
 
@@ -232,7 +232,7 @@ Partial Public Class Freenet
                                                                          codNaz
                                                                          ),
                                                             New XElement(xdescrizione, dexes),
-                                                            New XElement(xrisultato, General.btrTrim(rsEsdat2.Valore))
+                                                            New XElement(xrisultato, btrTrim(rsEsdat2.Valore))
                                                         )
 
                             xLabPrestazioni.Add(xDataEs)

@@ -14,7 +14,7 @@ Partial Public Class Freenet
     Public Function QueryMisureXmlDacodcli(ByVal idGarrinixBTR As String, ByVal passaAbdf As String, codcli As Integer,
                                            ByRef outputXML As String, ByRef errore As String) As Boolean
         Try
-            general.SetBTRConnection(idGarrinixBTR)
+            SetBTRConnection(idGarrinixBTR)
             outputXML = ""
             Dim ns As XNamespace = XNamespace.Get("")
             Dim nsmisure As XName = ns.GetName("misure")
@@ -39,7 +39,7 @@ Partial Public Class Freenet
             FrX = New XElement(nsmisure)
             F = FrX
             qry = "Select * from misure where codcli = " & codcli.ToString
-            l = general.modelBTR.ExecuteStoreQuery(Of misure)(qry).ToList
+            l = modelBTR.ExecuteStoreQuery(Of misure)(qry).ToList
             For Each ff As misure In l
                 ftx = New XElement(nsmisura)
                 ft = ftx
@@ -51,7 +51,7 @@ Partial Public Class Freenet
                 ft.Add(New XElement(nspressioneminima, IIf(ff.pmax <> 0, ff.pmax.ToString, "")))
                 ft.Add(New XElement(nspressionemassima, IIf(ff.vita <> 0, ff.vita.ToString, "")))
                 ft.Add(New XElement(nsfreqcardiaca, IIf(ff.fc <> 0, ff.fc.ToString, "")))
-                ft.Add(New XElement(nsritmocardiaco, IIf(General.btrTrim(ff.ritmo) <> "", General.btrTrim(ff.ritmo), "")))
+                ft.Add(New XElement(nsritmocardiaco, IIf(btrTrim(ff.ritmo) <> "", btrTrim(ff.ritmo), "")))
                 fnx = ft
                 F.Add(fnx)
             Next
@@ -60,7 +60,7 @@ Partial Public Class Freenet
         Catch ex As Exception
             errore = "QueryMisureXmlDacodcli: " & ex.Message
             If ex.InnerException IsNot Nothing Then errore = errore & " " & ex.InnerException.Message
-            General.ScriviLog(errore)
+            ScriviLog(errore)
         End Try
         Return False
     End Function
@@ -84,7 +84,7 @@ Partial Public Class Freenet
         Dim errorecodice As String
         Dim erroredescrizione As String
         Try
-            general.SetBTRConnection(idGarrinixBTR)
+            SetBTRConnection(idGarrinixBTR)
 
             outputXML = ""
             ed = XElement.Parse(inputXML)
@@ -131,8 +131,8 @@ Partial Public Class Freenet
                     dz.dexDiagnosi = descrizione
                     dz.diagnosi = codiceICD9
                     dz.status = stat
-                    general.modelBTR.problemis.AddObject(dz)
-                    res = general.modelBTR.SaveChanges
+                    modelBTR.problemis.AddObject(dz)
+                    res = modelBTR.SaveChanges
 
                     If res <> 1 Then
                         Throw New Exception("ERRORE: in inserimento record. Il conteggio dei record non corrisponde. (" & res.ToString & ")")
@@ -170,7 +170,7 @@ Partial Public Class Freenet
         Catch ex As Exception
             errore = "SalvaProblemiXmlDacodcli: " & ex.Message
             If ex.InnerException IsNot Nothing Then errore = errore & " " & ex.InnerException.Message
-            General.ScriviLog(errore)
+            ScriviLog(errore)
         End Try
         Return False
     End Function
@@ -196,7 +196,7 @@ Partial Public Class Freenet
         Dim erroredescrizione As String
 
         Try
-            general.SetBTRConnection(idGarrinixBTR)
+            SetBTRConnection(idGarrinixBTR)
             outputXML = ""
             ed = XElement.Parse(inputXML)
             Dim ns As XNamespace = XNamespace.Get("")
@@ -228,8 +228,8 @@ Partial Public Class Freenet
                     zx.dataA = DTD
                     zx.diagnosi = diagnosi
                     zx.commento = commento
-                    general.modelBTR.diarios.AddObject(zx)
-                    res = general.modelBTR.SaveChanges
+                    modelBTR.diarios.AddObject(zx)
+                    res = modelBTR.SaveChanges
 
                     If res <> 1 Then
                         Throw New Exception("ERRORE: in inserimento record. Il conteggio dei record non corrisponde. (" & res.ToString & ")")
@@ -267,7 +267,7 @@ Partial Public Class Freenet
         Catch ex As Exception
             errore = "SalvaDiarioclinicoDaXml: " & ex.Message
             If ex.InnerException IsNot Nothing Then errore = errore & " " & ex.InnerException.Message
-            General.ScriviLog(errore)
+            ScriviLog(errore)
         End Try
         Return False
     End Function

@@ -5,7 +5,7 @@ Partial Public Class Freenet
     'Query generico su tabella anagpaz, ritorna lista di oggetti anagpaz
     Public Function QueryAnagpazDacognomeEnomeEcodfisEcodreg(ByVal idGarrinixBTR As String, ByVal cognome As String, ByVal nome As String, ByVal codfis As String, ByVal codreg As String, ByRef Anagpazs As List(Of anagpaz), ByRef errore As String) As Boolean
         Try
-            general.SetBTRConnection(idGarrinixBTR)
+            SetBTRConnection(idGarrinixBTR)
 
             ' Rows whose decrypted tax code is empty are left out, and so are rows with a
             ' non-empty status. The {0}..{3} placeholders are passed to ExecuteStoreQuery as
@@ -20,7 +20,7 @@ Partial Public Class Freenet
             ' Each value gets a trailing "%" for a prefix match, so an empty argument matches
             ' every row. Surname, first name and tax code are upper-cased, but the card code
             ' is not.
-            Anagpazs = general.modelBTR.ExecuteStoreQuery(Of anagpaz)(query, Trim(cognome).ToUpper + "%", Trim(nome).ToUpper + "%", Trim(codfis).ToUpper + "%", Trim(codreg) + "%").ToList()
+            Anagpazs = modelBTR.ExecuteStoreQuery(Of anagpaz)(query, Trim(cognome).ToUpper + "%", Trim(nome).ToUpper + "%", Trim(codfis).ToUpper + "%", Trim(codreg) + "%").ToList()
             Return True
         Catch ex As Exception
             errore = ex.Message
@@ -29,7 +29,7 @@ Partial Public Class Freenet
             If ex.InnerException IsNot Nothing Then
                 errore += " " & ex.InnerException.Message
             End If
-            General.ScriviLog("QueryAnagpazDacognomeEnomeEcodfisEcodreg: " & errore)
+            ScriviLog("QueryAnagpazDacognomeEnomeEcodfisEcodreg: " & errore)
         End Try
         Return False
     End Function
@@ -41,7 +41,7 @@ Partial Public Class Freenet
     Public Function QueryAnagpazXmlDacodfis(ByVal idGarrinixBTR As String, ByVal codfis As String, ByRef outputXML As String, ByRef anagpazCodcli As Integer, ByRef errore As String) As Boolean
         Dim miaAnagpaz As anagpaz
         Try
-            general.SetBTRConnection(idGarrinixBTR)
+            SetBTRConnection(idGarrinixBTR)
 
             ' These are reset before the lookup so a miss leaves 0 and "" rather than the
             ' caller's old values.
@@ -60,39 +60,39 @@ Partial Public Class Freenet
             Dim query As String = "Select " & campiAnagpazDecrypt() & " from anagpaz where " & campoAnagpazCodfisDecrypt() & " = {0} "
 
             'ricerca su codice fiscale
-            miaAnagpaz = general.modelBTR.ExecuteStoreQuery(Of anagpaz)(query, Trim(codfis)).FirstOrDefault()
+            miaAnagpaz = modelBTR.ExecuteStoreQuery(Of anagpaz)(query, Trim(codfis)).FirstOrDefault()
 
             ' When no patient is found, the function returns False without setting errore.
             If (miaAnagpaz IsNot Nothing) Then
                 anagpazCodcli = miaAnagpaz.codcli
 
                 ' idcartella and codicefiscale both carry the tax code.
-                outputXel.Add(New XElement(ns.GetName("idcartella"), General.btrTrim(miaAnagpaz.codfis)))
-                outputXel.Add(New XElement(ns.GetName("codicefiscale"), General.btrTrim(miaAnagpaz.codfis)))
-                outputXel.Add(New XElement(ns.GetName("tessera"), General.btrTrim(miaAnagpaz.codreg)))
-                outputXel.Add(New XElement(ns.GetName("cognome"), General.btrTrim(miaAnagpaz.cognome)))
-                outputXel.Add(New XElement(ns.GetName("nome"), General.btrTrim(miaAnagpaz.Nome)))
-                outputXel.Add(New XElement(ns.GetName("sesso"), General.btrTrim(miaAnagpaz.sesso)))
+                outputXel.Add(New XElement(ns.GetName("idcartella"), btrTrim(miaAnagpaz.codfis)))
+                outputXel.Add(New XElement(ns.GetName("codicefiscale"), btrTrim(miaAnagpaz.codfis)))
+                outputXel.Add(New XElement(ns.GetName("tessera"), btrTrim(miaAnagpaz.codreg)))
+                outputXel.Add(New XElement(ns.GetName("cognome"), btrTrim(miaAnagpaz.cognome)))
+                outputXel.Add(New XElement(ns.GetName("nome"), btrTrim(miaAnagpaz.Nome)))
+                outputXel.Add(New XElement(ns.GetName("sesso"), btrTrim(miaAnagpaz.sesso)))
                 ' The dates are OLE Automation serials, where 0 is 30 Dec 1899. For example,
                 ' 2.0 becomes "19000101". Null or non-positive values give an empty string.
                 outputXel.Add(New XElement(ns.GetName("datanascita"), If(miaAnagpaz.datan.HasValue AndAlso miaAnagpaz.datan.Value > 0, Date.FromOADate(miaAnagpaz.datan.Value).ToString("yyyyMMdd"), "")))
-                outputXel.Add(New XElement(ns.GetName("comunenascita"), General.btrTrim(miaAnagpaz.luogon)))
+                outputXel.Add(New XElement(ns.GetName("comunenascita"), btrTrim(miaAnagpaz.luogon)))
                 ' provincianascita, tipoassistito and note are always written empty, so the
                 ' element set stays fixed.
                 outputXel.Add(New XElement(ns.GetName("provincianascita"), ""))
-                outputXel.Add(New XElement(ns.GetName("indirizzodomicilio"), General.btrTrim(miaAnagpaz.vianum)))
-                outputXel.Add(New XElement(ns.GetName("comunedomicilio"), General.btrTrim(miaAnagpaz.citta)))
-                outputXel.Add(New XElement(ns.GetName("provinciadomicilio"), General.btrTrim(miaAnagpaz.pv)))
-                outputXel.Add(New XElement(ns.GetName("capdomicilio"), General.btrTrim(miaAnagpaz.cap)))
-                outputXel.Add(New XElement(ns.GetName("indirizzoresidenza"), General.btrTrim(miaAnagpaz.domusvianum)))
-                outputXel.Add(New XElement(ns.GetName("comuneresidenza"), General.btrTrim(miaAnagpaz.domuscitta)))
-                outputXel.Add(New XElement(ns.GetName("provinciaresidenza"), General.btrTrim(miaAnagpaz.domuspv)))
-                outputXel.Add(New XElement(ns.GetName("capresidenza"), General.btrTrim(miaAnagpaz.domuscap)))
-                outputXel.Add(New XElement(ns.GetName("aslappartenenza"), General.btrTrim(miaAnagpaz.domusuls)))
-                outputXel.Add(New XElement(ns.GetName("aslassistenza"), General.btrTrim(miaAnagpaz.uls)))
-                outputXel.Add(New XElement(ns.GetName("grupposang"), General.btrTrim(miaAnagpaz.gruppos)))
-                outputXel.Add(New XElement(ns.GetName("fattorerh"), General.btrTrim(miaAnagpaz.rh)))
-                outputXel.Add(New XElement(ns.GetName("telefono"), General.btrTrim(miaAnagpaz.tel1)))
+                outputXel.Add(New XElement(ns.GetName("indirizzodomicilio"), btrTrim(miaAnagpaz.vianum)))
+                outputXel.Add(New XElement(ns.GetName("comunedomicilio"), btrTrim(miaAnagpaz.citta)))
+                outputXel.Add(New XElement(ns.GetName("provinciadomicilio"), btrTrim(miaAnagpaz.pv)))
+                outputXel.Add(New XElement(ns.GetName("capdomicilio"), btrTrim(miaAnagpaz.cap)))
+                outputXel.Add(New XElement(ns.GetName("indirizzoresidenza"), btrTrim(miaAnagpaz.domusvianum)))
+                outputXel.Add(New XElement(ns.GetName("comuneresidenza"), btrTrim(miaAnagpaz.domuscitta)))
+                outputXel.Add(New XElement(ns.GetName("provinciaresidenza"), btrTrim(miaAnagpaz.domuspv)))
+                outputXel.Add(New XElement(ns.GetName("capresidenza"), btrTrim(miaAnagpaz.domuscap)))
+                outputXel.Add(New XElement(ns.GetName("aslappartenenza"), btrTrim(miaAnagpaz.domusuls)))
+                outputXel.Add(New XElement(ns.GetName("aslassistenza"), btrTrim(miaAnagpaz.uls)))
+                outputXel.Add(New XElement(ns.GetName("grupposang"), btrTrim(miaAnagpaz.gruppos)))
+                outputXel.Add(New XElement(ns.GetName("fattorerh"), btrTrim(miaAnagpaz.rh)))
+                outputXel.Add(New XElement(ns.GetName("telefono"), btrTrim(miaAnagpaz.tel1)))
                 outputXel.Add(New XElement(ns.GetName("inizioassistenza"), If(miaAnagpaz.datas.HasValue AndAlso miaAnagpaz.datas.Value > 0, Date.FromOADate(miaAnagpaz.datas.Value).ToString("yyyyMMdd"), "")))
                 outputXel.Add(New XElement(ns.GetName("fineassistenza"), If(miaAnagpaz.datar.HasValue AndAlso miaAnagpaz.datar.Value > 0, Date.FromOADate(miaAnagpaz.datar.Value).ToString("yyyyMMdd"), "")))
                 outputXel.Add(New XElement(ns.GetName("tipoassistito"), ""))
@@ -107,7 +107,7 @@ Partial Public Class Freenet
             If ex.InnerException IsNot Nothing Then
                 errore &= " " & ex.InnerException.Message
             End If
-            General.ScriviLog("QueryAnagpazXmlDacodfis: " & errore)
+            ScriviLog("QueryAnagpazXmlDacodfis: " & errore)
         End Try
         Return False
     End Function
@@ -121,7 +121,7 @@ Partial Public Class Freenet
         Dim rowAltrEsenzione As altrEse
 
         Try
-            general.SetBTRConnection(idGarrinixBTR)
+            SetBTRConnection(idGarrinixBTR)
 
             outputXML = ""
             Dim ns As XNamespace = XNamespace.Get("")
@@ -131,7 +131,7 @@ Partial Public Class Freenet
 
             ' codcli is an Integer, so only digits are concatenated into the query text.
             Dim query As String = "Select * from esenz where codcli = " & codcli.ToString()
-            rowEsenzione = general.modelBTR.ExecuteStoreQuery(Of esenz)(query).FirstOrDefault()
+            rowEsenzione = modelBTR.ExecuteStoreQuery(Of esenz)(query).FirstOrDefault()
             ' Only the first esenz row for the patient is used.
             If rowEsenzione IsNot Nothing Then
                 ' Output order is pathology slots 1-7, status slots 1-3, INAIL, pregnancy,
@@ -178,7 +178,7 @@ Partial Public Class Freenet
             ' This is queried even when no esenz row exists, so a patient may get only these
             ' entries.
             query = "Select * from altrEse where codcli = " & codcli.ToString()
-            rowAltrEsenzione = general.modelBTR.ExecuteStoreQuery(Of altrEse)(query).FirstOrDefault()
+            rowAltrEsenzione = modelBTR.ExecuteStoreQuery(Of altrEse)(query).FirstOrDefault()
             If rowAltrEsenzione IsNot Nothing Then
                 QueryAltreseXmlRareDa0a1(idGarrinixBTR, rowAltrEsenzione.NesTicket0, rowAltrEsenzione.codEse0, rowAltrEsenzione.dataSc0, outputXel)
                 QueryAltreseXmlRareDa0a1(idGarrinixBTR, rowAltrEsenzione.NesTicket1, rowAltrEsenzione.codEse1, rowAltrEsenzione.dataSc1, outputXel)
@@ -194,7 +194,7 @@ Partial Public Class Freenet
             If ex.InnerException IsNot Nothing Then
                 errore &= " " & ex.InnerException.Message
             End If
-            General.ScriviLog(errore)
+            ScriviLog(errore)
         End Try
         Return False
     End Function
@@ -214,7 +214,7 @@ Partial Public Class Freenet
         'patologia
         Dim ns As XNamespace = XNamespace.Get("")
 
-        datom = General.btrTrim(numesticket)
+        datom = btrTrim(numesticket)
 
         ' In VB a string compared to Nothing is also equal to "", so a blank or missing ticket
         ' number skips the slot. A zero code skips it too.
@@ -237,7 +237,7 @@ Partial Public Class Freenet
                 Throw New Exception(messaggio)
             End If
 
-            miaAltrEse.Add(New XElement(ns.GetName("descrizioneesenzione"), General.btrTrim(rowPato.dexEsenz)))
+            miaAltrEse.Add(New XElement(ns.GetName("descrizioneesenzione"), btrTrim(rowPato.dexEsenz)))
 
             ' A Double compared to Nothing means 0, so an expiry of 0 is written as an empty
             ' date.
@@ -266,7 +266,7 @@ Partial Public Class Freenet
 
         Dim ns As XNamespace = XNamespace.Get("")
 
-        datom = General.btrTrim(numesticket)
+        datom = btrTrim(numesticket)
 
         If datom = Nothing Or codstat = 0 Then
             exit_function = True
@@ -282,7 +282,7 @@ Partial Public Class Freenet
             If Not QueryTabestatDaNumvoce(idGarrinixBTR, codstat, rowStat, messaggio) Then
                 Throw New Exception(messaggio)
             End If
-            miaAltrEse.Add(New XElement(ns.GetName("descrizioneesenzione"), General.btrTrim(rowStat.dex)))
+            miaAltrEse.Add(New XElement(ns.GetName("descrizioneesenzione"), btrTrim(rowStat.dex)))
 
             miaAltrEse.Add(New XElement(ns.GetName("datascadenza"), If(datasc = Nothing = True, "", Date.FromOADate(datasc).ToString("yyyyMMdd"))))
 
