@@ -17,6 +17,9 @@ Public Class CRUD
     ''' </summary>
     Public Shared Function QueryDSt(ByVal directoryDDF As String, ByVal directoryTabelle As String, ByVal codiceRegione As String, ByRef query As IEnumerable(Of DSt), ByRef errore As String) As Boolean
 
+        Dim mioDDF As BtLib.Ddf = Nothing
+        Dim cliDDF As BtLib.Record = Nothing
+
         Try
             ' A DDF directory equal to "SQLAttivo" is rejected before anything is opened. The
             ' exception text is what the caller gets back in errore.
@@ -29,9 +32,6 @@ Public Class CRUD
             ' are kept in separate variables.
             Dim Tabella As String = "diastru4"
             Dim Tavola As String = "dst"
-
-            Dim mioDDF As BtLib.Ddf
-            Dim cliDDF As BtLib.Record
 
             mioDDF = New BtLib.Ddf(directoryDDF)
 
@@ -92,6 +92,10 @@ Public Class CRUD
             ' message.
             errore = ex.Message
 
+        Finally
+
+            Rilascia(cliDDF, mioDDF)
+
         End Try
 
     End Function
@@ -106,6 +110,9 @@ Public Class CRUD
     ''' </summary>
     Public Shared Function QueryIs_arc01(ByVal directoryDDF As String, ByVal directoryTabelle As String, ByVal codiceRegione As String, ByRef query As IEnumerable(Of Is_arc01), ByRef errore As String) As Boolean
 
+        Dim mioDDF As BtLib.Ddf = Nothing
+        Dim cliDDF As BtLib.Record = Nothing
+
         Try
             If directoryDDF = "SQLAttivo" Then
                 Throw New System.Exception("Funzionalità non implementata se SQLAttivo")
@@ -114,9 +121,6 @@ Public Class CRUD
             Dim FileToOpen As String = String.Empty
             ' Here the DDF definition and the data file share the name "is_arc01".
             Dim Tabella As String = "is_arc01"
-
-            Dim mioDDF As BtLib.Ddf
-            Dim cliDDF As BtLib.Record
 
             mioDDF = New BtLib.Ddf(directoryDDF)
 
@@ -165,6 +169,10 @@ Public Class CRUD
 
             errore = ex.Message
 
+        Finally
+
+            Rilascia(cliDDF, mioDDF)
+
         End Try
 
     End Function
@@ -175,6 +183,9 @@ Public Class CRUD
     ''' </summary>
     Public Shared Function QueryIs_arc01WhereCodsiss(ByVal directoryDDF As String, ByVal directoryTabelle As String, ByVal codiceRegione As String, ByVal Codsiss As String, ByRef query As IEnumerable(Of Is_arc01), ByRef errore As String) As Boolean
 
+        Dim mioDDF As BtLib.Ddf = Nothing
+        Dim cliDDF As BtLib.Record = Nothing
+
         Try
             If directoryDDF = "SQLAttivo" Then
                 Throw New System.Exception("Funzionalità non implementata se SQLAttivo")
@@ -182,9 +193,6 @@ Public Class CRUD
 
             Dim FileToOpen As String = String.Empty
             Dim Tabella As String = "is_arc01"
-
-            Dim mioDDF As BtLib.Ddf
-            Dim cliDDF As BtLib.Record
 
             mioDDF = New BtLib.Ddf(directoryDDF)
 
@@ -232,6 +240,10 @@ Public Class CRUD
 
             errore = ex.Message
 
+        Finally
+
+            Rilascia(cliDDF, mioDDF)
+
         End Try
 
     End Function
@@ -242,6 +254,9 @@ Public Class CRUD
     ''' </summary>
     Public Shared Function InsertIs_arc01(ByVal directoryDDF As String, ByVal directoryTabelle As String, ByVal codiceRegione As String, ByRef dato As Is_arc01, ByRef errore As String) As Boolean
 
+        Dim mioDDF As BtLib.Ddf = Nothing
+        Dim cliDDF As BtLib.Record = Nothing
+
         Try
             If directoryDDF = "SQLAttivo" Then
                 Throw New System.Exception("Funzionalità non implementata se SQLAttivo")
@@ -249,9 +264,6 @@ Public Class CRUD
 
             Dim FileToOpen As String = String.Empty
             Dim Tabella As String = "is_arc01"
-
-            Dim mioDDF As BtLib.Ddf
-            Dim cliDDF As BtLib.Record
 
             mioDDF = New BtLib.Ddf(directoryDDF)
 
@@ -296,6 +308,7 @@ Public Class CRUD
             ' A nonzero code becomes an exception whose text comes from B_Error. It reaches errore
             ' prefixed with "Errore BTRIEVE: ".
             If retCode <> 0 Then
+                BtLib.Transaction.End()
                 Throw New System.Exception("Errore BTRIEVE: " & B_Error(retCode))
             End If
 
@@ -315,6 +328,10 @@ Public Class CRUD
 
             errore = ex.Message
 
+        Finally
+
+            Rilascia(cliDDF, mioDDF)
+
         End Try
 
     End Function
@@ -329,6 +346,9 @@ Public Class CRUD
     ''' </summary>
     Public Shared Function QueryIs_arc05(ByVal directoryDDF As String, ByVal directoryTabelle As String, ByVal codiceRegione As String, ByRef query As IEnumerable(Of is_arc05), ByRef errore As String) As Boolean
 
+        Dim mioDDF As BtLib.Ddf = Nothing
+        Dim cliDDF As BtLib.Record = Nothing
+
         Try
             If directoryDDF = "SQLAttivo" Then
                 Throw New System.Exception("Funzionalità non implementata se SQLAttivo")
@@ -336,9 +356,6 @@ Public Class CRUD
 
             Dim FileToOpen As String = String.Empty
             Dim Tabella As String = "is_arc05"
-
-            Dim mioDDF As BtLib.Ddf
-            Dim cliDDF As BtLib.Record
 
             mioDDF = New BtLib.Ddf(directoryDDF)
 
@@ -385,6 +402,10 @@ Public Class CRUD
 
             errore = ex.Message
 
+        Finally
+
+            Rilascia(cliDDF, mioDDF)
+
         End Try
 
     End Function
@@ -396,6 +417,9 @@ Public Class CRUD
     Public Shared Function QueryIs_arc05WhereCodsiss(ByVal directoryDDF As String, ByVal directoryTabelle As String, ByVal codiceRegione As String,
                                                      ByVal Codsiss As String, ByRef query As IEnumerable(Of is_arc05), ByRef errore As String) As Boolean
 
+        Dim mioDDF As BtLib.Ddf = Nothing
+        Dim cliDDF As BtLib.Record = Nothing
+
         Try
             If directoryDDF = "SQLAttivo" Then
                 Throw New System.Exception("Funzionalità non implementata se SQLAttivo")
@@ -403,9 +427,6 @@ Public Class CRUD
 
             Dim FileToOpen As String = String.Empty
             Dim Tabella As String = "is_arc05"
-
-            Dim mioDDF As BtLib.Ddf
-            Dim cliDDF As BtLib.Record
 
             mioDDF = New BtLib.Ddf(directoryDDF)
 
@@ -450,6 +471,10 @@ Public Class CRUD
 
             errore = ex.Message
 
+        Finally
+
+            Rilascia(cliDDF, mioDDF)
+
         End Try
 
     End Function
@@ -462,6 +487,9 @@ Public Class CRUD
                                                                  ByVal Tipoiatros As String, ByVal Codiatros As String,
                                                                  ByRef query As IEnumerable(Of is_arc05), ByRef errore As String) As Boolean
 
+        Dim mioDDF As BtLib.Ddf = Nothing
+        Dim cliDDF As BtLib.Record = Nothing
+
         Try
             If directoryDDF = "SQLAttivo" Then
                 Throw New System.Exception("Funzionalità non implementata se SQLAttivo")
@@ -469,9 +497,6 @@ Public Class CRUD
 
             Dim FileToOpen As String = String.Empty
             Dim Tabella As String = "is_arc05"
-
-            Dim mioDDF As BtLib.Ddf
-            Dim cliDDF As BtLib.Record
 
             mioDDF = New BtLib.Ddf(directoryDDF)
 
@@ -518,6 +543,10 @@ Public Class CRUD
 
             errore = ex.Message
 
+        Finally
+
+            Rilascia(cliDDF, mioDDF)
+
         End Try
 
     End Function
@@ -528,6 +557,9 @@ Public Class CRUD
     ''' </summary>
     Public Shared Function InsertIs_arc05(ByVal directoryDDF As String, ByVal directoryTabelle As String, ByVal codiceRegione As String, ByRef dato As is_arc05, ByRef errore As String) As Boolean
 
+        Dim mioDDF As BtLib.Ddf = Nothing
+        Dim cliDDF As BtLib.Record = Nothing
+
         Try
             If directoryDDF = "SQLAttivo" Then
                 Throw New System.Exception("Funzionalità non implementata se SQLAttivo")
@@ -535,9 +567,6 @@ Public Class CRUD
 
             Dim FileToOpen As String = String.Empty
             Dim Tabella As String = "is_arc05"
-
-            Dim mioDDF As BtLib.Ddf
-            Dim cliDDF As BtLib.Record
 
             mioDDF = New BtLib.Ddf(directoryDDF)
 
@@ -572,6 +601,7 @@ Public Class CRUD
             Dim retCode As Integer = cliDDF.Write(BtLib.Operation.Insert)
 
             If retCode <> 0 Then
+                BtLib.Transaction.End()
                 Throw New System.Exception("Errore BTRIEVE: " & B_Error(retCode))
             End If
 
@@ -591,6 +621,10 @@ Public Class CRUD
 
             errore = ex.Message
 
+        Finally
+
+            Rilascia(cliDDF, mioDDF)
+
         End Try
 
     End Function
@@ -605,6 +639,9 @@ Public Class CRUD
     ''' </summary>
     Public Shared Function QueryPsP(ByVal directoryDDF As String, ByVal directoryTabelle As String, ByVal codiceRegione As String, ByRef query As IEnumerable(Of PsP), ByRef errore As String) As Boolean
 
+        Dim mioDDF As BtLib.Ddf = Nothing
+        Dim cliDDF As BtLib.Record = Nothing
+
         Try
             If directoryDDF = "SQLAttivo" Then
                 Throw New System.Exception("Funzionalità non implementata se SQLAttivo")
@@ -615,9 +652,6 @@ Public Class CRUD
             ' "diastru4".
             Dim Tabella As String = "psp3"
             Dim Tavola As String = "psp"
-
-            Dim mioDDF As BtLib.Ddf
-            Dim cliDDF As BtLib.Record
 
             mioDDF = New BtLib.Ddf(directoryDDF)
 
@@ -665,11 +699,29 @@ Public Class CRUD
 
             errore = ex.Message
 
+        Finally
+
+            Rilascia(cliDDF, mioDDF)
+
         End Try
 
     End Function
 
 
 #End Region
+
+    ''' <summary>
+    ''' Closes and disposes the record and the Ddf still held when a method leaves early.
+    ''' </summary>
+    Private Shared Sub Rilascia(ByVal cliDDF As BtLib.Record, ByVal mioDDF As BtLib.Ddf)
+        If cliDDF IsNot Nothing Then
+            Try
+                cliDDF.Close()
+            Catch
+            End Try
+            cliDDF.Dispose()
+        End If
+        If mioDDF IsNot Nothing Then mioDDF.Dispose()
+    End Sub
 
 End Class
