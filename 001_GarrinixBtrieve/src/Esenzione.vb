@@ -137,6 +137,7 @@ Public Class Esenzioni
 											   ByRef MODoINS As String,
 											   ByRef errore As String) As Boolean
 
+		Dim transazioneAperta As Boolean = False
 		Dim ddf As BtLib.Ddf = Nothing
 		Dim rc As BtLib.Record = Nothing
 
@@ -156,6 +157,7 @@ Public Class Esenzioni
 			' The lookup and the single write run inside one Btrieve transaction, which
 			' Transaction.End closes only after the write has succeeded.
 			BtLib.Transaction.Begin()
+			transazioneAperta = True
 
 			Dim exstEsenz As Garrinix.Btrieve.esenz = Nothing
 			Dim exstEsenzQuery As IEnumerable(Of Garrinix.Btrieve.esenz)
@@ -269,6 +271,7 @@ Public Class Esenzioni
 			End If
 
 			BtLib.Transaction.End()
+			transazioneAperta = False
 
 			Return True
 
@@ -279,6 +282,10 @@ Public Class Esenzioni
 
 		Finally
 
+			If transazioneAperta Then
+				BtLib.Transaction.Abort()
+				transazioneAperta = False
+			End If
 			If rc IsNot Nothing Then
 				If rc.IsOpen Then
 					rc.Close()

@@ -1,8 +1,8 @@
 ' Stand-in for the Btrieve engine and its BtLib .NET wrapper: transactions.
 
 ''' <summary>
-''' Begin and End mark a transaction. The stand-in engine writes every Insert, Update and Delete
-''' through to the file at once, and 001 never aborts, so there is nothing for them to hold.
+''' Begin, End and Abort mark a transaction. The stand-in engine writes every Insert, Update and
+''' Delete through to the file at once, so there is nothing for them to hold or undo.
 ''' </summary>
 Public NotInheritable Class Transaction
 
@@ -13,6 +13,9 @@ Public NotInheritable Class Transaction
     End Sub
 
     Public Shared Sub [End]()
+    End Sub
+
+    Public Shared Sub Abort()
     End Sub
 
 End Class
