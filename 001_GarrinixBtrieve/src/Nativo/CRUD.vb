@@ -210,6 +210,8 @@ Public Class CRUD
                 ' throws and nothing is inserted.
                 StatusCode = Native.BtrCall(Operation.Insert, posBlock, dataPtr, dataBufferLength, dataBuffer, keyNumber, keyNumber)
                 If StatusCode <> 0 Then
+                    System.Runtime.InteropServices.Marshal.FreeCoTaskMem(dataPtr)
+                    Native.BtrCall(Operation.Close, posBlock, keyBuffer, dataBufferLength, dataBuffer, fileLength, 0)
                     Throw New Exception("Errore BTRIEVE: " & B_Error(StatusCode))
                 End If
 
@@ -501,6 +503,8 @@ Public Class CRUD
             ' is created.
             StatusCode = Native.BtrCall(Operation.GetEqual, posBlock, keyPtr, keyLength, dataBuffer, FileNameLen, keyNumber)
             If StatusCode <> 0 Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(keyPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, keyLength, dataBuffer, FileNameLen, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(StatusCode))
             End If
 
@@ -579,6 +583,8 @@ Public Class CRUD
             keyNumber = 0
             StatusCode = Native.BtrCall(Operation.GetEqual, posBlock, keyPtr, keyLength, dataBuffer, FileNameLen, keyNumber)
             If StatusCode <> 0 Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(keyPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, keyLength, dataBuffer, FileNameLen, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(StatusCode))
             End If
 
@@ -654,6 +660,8 @@ Public Class CRUD
             keyNumber = 0
             StatusCode = Native.BtrCall(Operation.GetEqual, posBlock, keyPtr, keyLength, dataBuffer, FileNameLen, keyNumber)
             If StatusCode <> 0 Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(keyPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, keyLength, dataBuffer, FileNameLen, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(StatusCode))
             End If
 
@@ -725,6 +733,8 @@ Public Class CRUD
             keyNumber = 0
             StatusCode = Native.BtrCall(Operation.GetEqual, posBlock, keyPtr, keyLength, dataBuffer, FileNameLen, keyNumber)
             If StatusCode <> 0 Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(keyPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, keyLength, dataBuffer, FileNameLen, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(StatusCode))
             End If
 
@@ -954,6 +964,8 @@ Public Class CRUD
             keyNumber = 0
             StatusCode = Native.BtrCall(Operation.GetEqual, posBlock, keyPtr, keyLength, dataBuffer, FileNameLen, keyNumber)
             If StatusCode <> 0 Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(keyPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, keyLength, dataBuffer, FileNameLen, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(StatusCode))
             End If
 
@@ -1026,6 +1038,8 @@ Public Class CRUD
             keyNumber = 0
             StatusCode = Native.BtrCall(Operation.GetEqual, posBlock, keyPtr, keyLength, dataBuffer, FileNameLen, keyNumber)
             If StatusCode <> 0 Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(keyPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, keyLength, dataBuffer, FileNameLen, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(StatusCode))
             End If
 
@@ -1207,6 +1221,8 @@ Public Class CRUD
             keyNumber = 0
             StatusCode = Native.BtrCall(Operation.GetEqual, posBlock, keyPtr, keyLength, dataBuffer, FileNameLen, keyNumber)
             If StatusCode <> 0 Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(keyPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, keyLength, dataBuffer, FileNameLen, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(StatusCode))
             End If
 
@@ -1285,6 +1301,8 @@ Public Class CRUD
             keyNumber = 0
             StatusCode = Native.BtrCall(Operation.GetEqual, posBlock, keyPtr, keyLength, dataBuffer, FileNameLen, keyNumber)
             If StatusCode <> 0 Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(keyPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, keyLength, dataBuffer, FileNameLen, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(StatusCode))
             End If
 
@@ -1364,6 +1382,8 @@ Public Class CRUD
             keyNumber = 0
             StatusCode = Native.BtrCall(Operation.GetEqual, posBlock, keyPtr, keyLength, dataBuffer, FileNameLen, keyNumber)
             If StatusCode <> 0 Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(keyPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, keyLength, dataBuffer, FileNameLen, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(StatusCode))
             End If
 
@@ -1436,6 +1456,8 @@ Public Class CRUD
             keyNumber = 0
             StatusCode = Native.BtrCall(Operation.GetEqual, posBlock, keyPtr, keyLength, dataBuffer, FileNameLen, keyNumber)
             If StatusCode <> 0 Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(keyPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, keyLength, dataBuffer, FileNameLen, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(StatusCode))
             End If
 
@@ -1511,6 +1533,8 @@ Public Class CRUD
             keyNumber = 0
             StatusCode = Native.BtrCall(Operation.GetEqual, posBlock, keyPtr, keyLength, dataBuffer, FileNameLen, keyNumber)
             If StatusCode <> 0 Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(keyPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, keyLength, dataBuffer, FileNameLen, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(StatusCode))
             End If
 
@@ -1583,6 +1607,8 @@ Public Class CRUD
             keyNumber = 0
             StatusCode = Native.BtrCall(Operation.GetEqual, posBlock, keyPtr, keyLength, dataBuffer, FileNameLen, keyNumber)
             If StatusCode <> 0 Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(keyPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, keyLength, dataBuffer, FileNameLen, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(StatusCode))
             End If
 
@@ -1747,6 +1773,8 @@ Public Class CRUD
             StatusCode = Native.BtrCall(Operation.GetEqual, posBlock, dbPtr, dataBufferLength, dataBuffer, FileNameLen, keyNumber)
 
             If StatusCode <> 0 Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(dbPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, dataBufferLength, dataBuffer, FileNameLen, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(StatusCode))
             End If
 
@@ -1828,6 +1856,8 @@ Public Class CRUD
             keyNumber = 0
             StatusCode = Native.BtrCall(Operation.GetEqual, posBlock, keyPtr, keyLength, dataBuffer, FileNameLen, keyNumber)
             If StatusCode <> 0 Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(keyPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, keyLength, dataBuffer, FileNameLen, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(StatusCode))
             End If
 
@@ -1931,6 +1961,8 @@ Public Class CRUD
             ' status. An empty file also ends here, because GetFirst returns 9 and the loop never
             ' runs.
             If foundRecord = False Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(dbPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, dataBufferLength, dataBuffer, fileLength, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(4))
             Else
                 ' Btrieve Delete acts on the record the scan stopped on. Copying the caller's
@@ -2026,6 +2058,8 @@ Public Class CRUD
             Loop
 
             If foundRecord = False Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(dbPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, dataBufferLength, dataBuffer, fileLength, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(4))
             Else
                 db = nuovoRecord
@@ -2121,6 +2155,8 @@ Public Class CRUD
             Loop
 
             If foundRecord = False Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(dbPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, dataBufferLength, dataBuffer, fileLength, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(4))
             Else
                 db = nuovoRecord
@@ -2214,6 +2250,8 @@ Public Class CRUD
             Loop
 
             If foundRecord = False Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(dbPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, dataBufferLength, dataBuffer, fileLength, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(4))
             Else
                 db = nuovoRecord
@@ -2284,6 +2322,8 @@ Public Class CRUD
             keyNumber = 0
             StatusCode = Native.BtrCall(Operation.GetEqual, posBlock, keyPtr, keyLength, dataBuffer, FileNameLen, keyNumber)
             If StatusCode <> 0 Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(keyPtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, keyLength, dataBuffer, FileNameLen, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(StatusCode))
             End If
 
@@ -2365,6 +2405,9 @@ Public Class CRUD
             ' A missing key throws before the Delete, so nothing is removed.
             StatusCode = Native.BtrCall(Operation.GetEqual, posBlock, dbPtr, dataBufferLength, chiavePtr, lunghezza, keyNumber)
             If StatusCode <> 0 Then
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(dbPtr)
+                System.Runtime.InteropServices.Marshal.FreeCoTaskMem(chiavePtr)
+                Native.BtrCall(Operation.Close, posBlock, keyBuffer, dataBufferLength, dataBuffer, lunghezza, 0)
                 Throw New Exception("Errore BTRIEVE: " & B_Error(StatusCode))
             End If
 
