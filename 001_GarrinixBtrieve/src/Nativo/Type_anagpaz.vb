@@ -287,9 +287,9 @@ Public Class Type_anagpaz
 
   ''' <summary>
   ''' Key buffer for searches by surname then first name. Field order sets the order of the key
-  ''' segments. Under CharSet.Unicode each Char marshals as two bytes, so this buffer is 120 bytes.
+  ''' segments. Under CharSet.Ansi each Char marshals as one byte, so this buffer is 60 bytes.
   ''' </summary>
-  <StructLayout( LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Unicode )> _
+  <StructLayout( LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Ansi )> _
   Public Class chiave1
     ''' <summary>
     ''' There is no initializer, so the array must be assigned before marshalling, and its length
@@ -302,9 +302,9 @@ Public Class Type_anagpaz
   End Class
   ''' <summary>
   ''' Key made of status followed by surname and first name as a single 60-character block. That is
-  ''' 61 characters, or 122 bytes under CharSet.Unicode.
+  ''' 61 characters, or 61 bytes under CharSet.Ansi.
   ''' </summary>
-  <StructLayout( LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Unicode )> _
+  <StructLayout( LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Ansi )> _
   Public Class chiave4
     <MarshalAs( UnmanagedType.ByValArray, sizeconst:=1 )> _
     Public status() As Char
@@ -319,7 +319,7 @@ Public Class Type_anagpaz
   ''' Same two fields as chiave1 in the opposite order, so searches sort by first name first.
   ''' Swapping the declarations would make it the same key as chiave1.
   ''' </summary>
-  <StructLayout( LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Unicode )> _
+  <StructLayout( LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Ansi )> _
   Public Class chiave6
     <MarshalAs( UnmanagedType.ByValArray, sizeconst:=30 )> _
     Public Nome() As Char
