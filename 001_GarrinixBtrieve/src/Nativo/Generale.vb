@@ -41,13 +41,13 @@ Namespace Nativo
         ''' Key buffers copy the record field widths. chiave1 is codice (5) and chiave2 is
         ''' denominazione (40), so a key value fits its field without padding changes.
         ''' </summary>
-        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Unicode)> _
+        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Ansi)> _
         Public Class chiave1
             <MarshalAs(UnmanagedType.ByValArray, SizeConst:=5)> _
             Public codice As Char() = "     ".ToCharArray()
 
         End Class
-        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Unicode)> _
+        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Ansi)> _
         Public Class chiave2
             <MarshalAs(UnmanagedType.ByValArray, SizeConst:=40)> _
             Public denominazione As Char() = "                                        ".ToCharArray()
@@ -75,13 +75,13 @@ Namespace Nativo
         <MarshalAs(UnmanagedType.ByValArray, SizeConst:=4)> _
         Public codTabPt As Char() = "    ".ToCharArray()
 
-        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Unicode)> _
+        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Ansi)> _
         Public Class chiave1
             <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> _
             Public codice As Char() = "        ".ToCharArray()
 
         End Class
-        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Unicode)> _
+        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Ansi)> _
         Public Class chiave2
             <MarshalAs(UnmanagedType.ByValArray, SizeConst:=40)> _
             Public denominazione As Char() = "                                        ".ToCharArray()
@@ -116,7 +116,7 @@ Namespace Nativo
         ''' chiave1 orders the segments vaccine then disease, so a lookup on the vaccine code alone
         ''' reaches all its diseases.
         ''' </summary>
-        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Unicode)> _
+        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Ansi)> _
         Public Class chiave1
             <MarshalAs(UnmanagedType.ByValArray, SizeConst:=5)> _
             Public codicevacc As Char() = "     ".ToCharArray()
@@ -128,7 +128,7 @@ Namespace Nativo
         ''' Same two codes as chiave1 in reverse order, so the pairs can also be reached starting
         ''' from the disease. Segment order here must stay disease first.
         ''' </summary>
-        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Unicode)> _
+        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Ansi)> _
         Public Class chiave2
             <MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> _
             Public codicemalattia As Char() = "        ".ToCharArray()
@@ -410,14 +410,14 @@ Namespace Nativo
         ''' sets each one. Each key starts with its leading segment and ends with nomecomm, except
         ''' chiave5, which pairs nomecomm with formafarm.
         ''' </summary>
-        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Unicode)> _
+        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Ansi)> _
         Public Class chiave5
             <MarshalAs(UnmanagedType.ByValArray, SizeConst:=50)> _
             Public nomecomm As Char()
             <MarshalAs(UnmanagedType.ByValArray, SizeConst:=50)> _
             Public formafarm As Char()
         End Class
-        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Unicode)> _
+        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Ansi)> _
         Public Class chiave6
             <MarshalAs(UnmanagedType.ByValArray, SizeConst:=6)> _
             Public casafarm As Char()
@@ -425,7 +425,7 @@ Namespace Nativo
             Public nomecomm As Char()
 
         End Class
-        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Unicode)> _
+        <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Ansi)> _
         Public Class chiave7
             <MarshalAs(UnmanagedType.ByValArray, SizeConst:=6)> _
             Public codspe As Char()

@@ -225,7 +225,7 @@ Public Class Type_tsfbdf15
     ''' come from, here 50 + 50 characters. Swapping segments changes the key's byte order and
     ''' therefore its sort order.
     ''' </summary>
-    <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Unicode)> _
+    <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Ansi)> _
     Public Class chiave5
         ''' <summary>
         ''' These arrays have no initializer, so they start as Nothing, unlike the blank-filled
@@ -240,7 +240,7 @@ Public Class Type_tsfbdf15
     ''' <summary>
     ''' Maker code first, then trade name, so entries group by maker.
     ''' </summary>
-    <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Unicode)> _
+    <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Ansi)> _
    Public Class chiave6
         <MarshalAs(UnmanagedType.ByValArray, SizeConst:=6)> _
         Public casafarm() As Char ' c(6)
@@ -251,7 +251,7 @@ Public Class Type_tsfbdf15
     ''' <summary>
     ''' Key on codspe followed by the trade name.
     ''' </summary>
-    <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Unicode)> _
+    <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Ansi)> _
     Public Class chiave7
         <MarshalAs(UnmanagedType.ByValArray, SizeConst:=6)> _
         Public codspe() As Char ' c(6)
@@ -262,7 +262,7 @@ Public Class Type_tsfbdf15
     ''' <summary>
     ''' Key on the ATC code followed by the trade name.
     ''' </summary>
-    <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Unicode)> _
+    <StructLayout(LayoutKind.Sequential, Pack:=1, CharSet:=CharSet.Ansi)> _
     Public Class chiave8
         <MarshalAs(UnmanagedType.ByValArray, SizeConst:=7)> _
         Public atc() As Char ' c(7)
