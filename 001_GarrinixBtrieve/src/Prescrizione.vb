@@ -47,8 +47,6 @@ Public Class Prescrizione
 			End While
 
 			rc.Close()
-			rc.Dispose()
-			ddf.Dispose()
 
 			QueryPrescriz = True
 
@@ -56,6 +54,9 @@ Public Class Prescrizione
 			errore = ex0.Message & " " & ex0.ErrorCode.ToString & " " & ex0.BtrieveStatus.ToString
 		Catch ex As System.Exception
 			errore = ex.Message
+		Finally
+			If rc IsNot Nothing Then rc.Dispose()
+			If ddf IsNot Nothing Then ddf.Dispose()
 		End Try
 
 
