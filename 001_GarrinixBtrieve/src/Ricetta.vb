@@ -89,9 +89,18 @@ Public Class Ricetta
             rec.OwnerName = GETKEYPSWD("NEW")
 
             rec.Open()
-            ' Exact string match, with no trimming on either side.
-            query = From p In rec.Query(Of ricette)() _
-                Where p.nroRicetta = nroRicetta
+            Try
+                ' Exact string match, with no trimming on either side.
+                query = From p In rec.Query(Of ricette)() _
+                    Where p.nroRicetta = nroRicetta
+            Catch ex As BtLib.Exception
+                If ex.BtrieveStatus = 9 Then
+                    'Caso Particolare dei Record Vuoti
+                    query = New List(Of ricette)
+                Else
+                    Throw ex
+                End If
+            End Try
             Return True
         Catch ex As BtLib.Exception
             errore = ex.Message & " " & ex.ErrorCode.ToString & " " & ex.BtrieveStatus.ToString
