@@ -118,8 +118,8 @@ Public Class BtrSQL
   Public Property Percorsi As GarrinixPaths
 
   ''' <summary>
-  ''' Construction goes on after either failure, with only a warning dialog. The field that failed
-  ''' stays Nothing, and a later Load or BTR2SQLite call fails on it.
+  ''' Either failure is shown as a warning dialog and then rethrown, so no instance is built with
+  ''' a field left Nothing.
   ''' </summary>
   Sub New(directoryGarrinix As String)
     Try
@@ -129,6 +129,7 @@ Public Class BtrSQL
       If avviso.ShowDialog() = Windows.Forms.DialogResult.Abort Then
 
       End If
+      Throw
     End Try
 
     Try
@@ -138,6 +139,7 @@ Public Class BtrSQL
       If avviso.ShowDialog() = Windows.Forms.DialogResult.Abort Then
 
       End If
+      Throw
     End Try
   End Sub
 
