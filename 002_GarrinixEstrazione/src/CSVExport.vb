@@ -57,8 +57,8 @@ Public Class CSVExport
                 ' keeping the column count.
                 If (Not v Is Nothing) Then
                     Dim p As String = v.ToString()
-                    If p.Contains(",") Then
-                        p = """" + p + """"
+                    If p.Contains(",") OrElse p.Contains("""") Then
+                        p = """" + p.Replace("""", """""") + """"
                     End If
 
                     If p.Contains(vbCr) Then
