@@ -184,9 +184,11 @@ Module ExcelHelper
                 book.Save(fullFileName)
             Catch ex As IOException
                 ' Only one retry is offered. A second IOException escapes to the outer handler. On
-                ' Cancel, the file is still opened.
+                ' Cancel, nothing is saved and the file is not opened.
                 If MsgBox("File occupato. Chiudere il file e riprovare.", MsgBoxStyle.RetryCancel + MsgBoxStyle.Exclamation) = MsgBoxResult.Retry Then
                     book.Save(fullFileName)
+                Else
+                    Exit Sub
                 End If
             Catch ex2 As Exception
                 Throw New Exception(k_err_InitExcel3, ex2)
