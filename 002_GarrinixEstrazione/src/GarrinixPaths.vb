@@ -51,11 +51,11 @@ Public Class GarrinixPaths
         Me.posizioneArchivi = Garrinix.Btrieve.General.StringFromChars(Iniz(0).Dir1)
         Me.posizioneBDF = Garrinix.Btrieve.General.StringFromChars(Iniz(2).Dir1)
         Me.posizioneTabelle = Nothing
-        ' A sixth entry is optional; when absent, posizioneTabelle stays Nothing.
+        ' A sixth entry is optional; when absent, posizioneTabelle defaults to posizioneArchivi\tabelle.
         Try
             Me.posizioneTabelle = Garrinix.Btrieve.General.StringFromChars(Iniz(5).Dir1)
         Catch ex As Exception
-
+            Me.posizioneTabelle = Path.Combine(Me.posizioneArchivi, "tabelle")
         End Try
 
         ' Throws only when both folders are missing, so one valid folder is enough.
