@@ -121,10 +121,15 @@ Public Class Opzioni
 
             'Controlla 
             Dim d As Date
-            ' This parses the fixed text "01/01/2010" with the entered pattern, so only patterns
-            ' that match that exact text pass. For example, "dd/MM/yyyy" passes. The check runs
+            ' A sample date is written with the entered pattern and read back with it, so any
+            ' pattern that round-trips passes, for example "dd/MM/yyyy" or "dd-MM-yy". The check runs
             ' whichever date radio button is selected.
-            If Date.TryParseExact("01/01/2010", tbDataCustom.Text, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.AdjustToUniversal, d) Then
+            Dim testoProva As String = Nothing
+            Try
+                testoProva = New Date(2010, 1, 1).ToString(tbDataCustom.Text, Globalization.CultureInfo.InvariantCulture)
+            Catch exFormato As FormatException
+            End Try
+            If Date.TryParseExact(testoProva, tbDataCustom.Text, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.AdjustToUniversal, d) Then
                 My.Settings.DoloreFormatoDataCustom = tbDataCustom.Text
             Else
                 ErrorProvider1.SetError(tbDataCustom, "Impossibile convertire la data nel formato impostato: utilizzare la notazione inglese, per es. dd/MM/yyyy, dd-MM-yyyy, dd/MM/yy.")
@@ -185,7 +190,7 @@ Public Class Opzioni
             dtpEstrazioneBMI.Value = My.Settings.DoloreDataEstrazioneBMI
 
             tbSeparatoreCSVCustom.Text = My.Settings.DoloreSeparatoreElencoCSVCustom
-            rbDataStandard.Checked = My.Settings.DoloreFormatoData = "STANDARD"
+            rbDataStandard.Checked = My.Settings.DoloreFormatoData = "STANDARD" OrElse My.Settings.DoloreFormatoData = "dd/MM/yyyy"
 
 
             ' Any stored value other than 1, 2 or 3 leaves the radio buttons as set in the
@@ -202,7 +207,7 @@ Public Class Opzioni
                     m_SeparatoreCSV = My.Settings.DoloreSeparatoreElencoCSVCustom
             End Select
 
-            rbDataStandard.Checked = (My.Settings.DoloreFormatoData = "STANDARD")
+            rbDataStandard.Checked = (My.Settings.DoloreFormatoData = "STANDARD" OrElse My.Settings.DoloreFormatoData = "dd/MM/yyyy")
             rbDataCustum.Checked = (rbDataStandard.Checked = False)
 
             Dim dt_QuickParams As DataTable
@@ -251,6 +256,7 @@ Public Class Opzioni
                 .Rows.Add(dr)
                 dr = .NewRow
                 dr.Item(0) = "Password di protezione dei files"
+                .Rows.Add(dr)
 
             End With
 

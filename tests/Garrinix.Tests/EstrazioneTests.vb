@@ -237,9 +237,12 @@ Public Class EstrazioneTests
         Dim percorso = Trova(Of TextBox)(f, "tbPathGarrinixINI")
         percorso.Text = Path.Combine(dir, "archivi")
         Trova(Of TextBox)(f, "tbPathExport").Text = dir
+        Dim formato = Trova(Of TextBox)(f, "tbDataCustom")
+        formato.Text = "dd-MM-yy"
         Trova(Of Button)(f, "btSalvaImpostazioni").PerformClick()
         Dim errori = CType(GetType(Opzioni).GetProperty("ErrorProvider1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), ErrorProvider)
         Assert.Equal("Garrinix.ini non trovato nel percorso specificato", errori.GetError(percorso))
+        Assert.Equal("", errori.GetError(formato))
         Assert.Equal(dir, Impostazione("PathGarrinixINI"))
         Assert.Equal(dir, Impostazione("DolorePathEstrazione"))
     End Sub
