@@ -57,7 +57,7 @@ Public Class OpzioniSindromeMetabolica
             Else
                 ' The folder is stored only if garrinix.ini is there. Otherwise the previous saved
                 ' folder stays in effect.
-                .PathGarrinixINI = tbPathGarrinixINI.Text
+                .PathGarrinixINI = tbPathGarrinixINI.Text.Trim
             End If
 
             .misuraObesitaAddominale = IIf(rbAddome.Checked, obesitaAddominale.CIRCON_ADDOME, obesitaAddominale.CIRCON_VITA)
@@ -141,19 +141,19 @@ Public Class OpzioniSindromeMetabolica
         Const GB_LIMIT As ULong = MB_LIMIT * 1024
         Const TB_LIMIT As ULong = GB_LIMIT * 1024
 
-        ' Thresholds are strict: exactly 1024 bytes is returned as 1024, while 3,221,225,472 bytes
-        ' is above GB_LIMIT and gives 3. No unit is appended.
+        ' Thresholds are strict: exactly 1024 bytes is returned as 1024 B, while 3,221,225,472 bytes
+        ' is above GB_LIMIT and gives 3 GB. The value is rounded to decimals and followed by its unit.
         Select Case bytes
             Case Is > TB_LIMIT
-                Return String.Format(bytes / TB_LIMIT)
+                Return String.Format("{0} TB", Math.Round(bytes / TB_LIMIT, decimals))
             Case Is > GB_LIMIT
-                Return String.Format(bytes / GB_LIMIT)
+                Return String.Format("{0} GB", Math.Round(bytes / GB_LIMIT, decimals))
             Case Is > MB_LIMIT
-                Return String.Format(bytes / MB_LIMIT)
+                Return String.Format("{0} MB", Math.Round(bytes / MB_LIMIT, decimals))
             Case Is > KB_LIMIT
-                Return String.Format(bytes / KB_LIMIT)
+                Return String.Format("{0} KB", Math.Round(bytes / KB_LIMIT, decimals))
             Case Else
-                Return bytes
+                Return String.Format("{0} B", bytes)
         End Select
     End Function
 
