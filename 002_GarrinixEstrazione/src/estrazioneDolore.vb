@@ -322,12 +322,12 @@ Public Class estrazioneDolore
                                 Case 6 To 9
                                     stileCella = "CelesteStyle"
                                     StileCella2 = "CelesteStyle"
-                                Case Is < 6
-                                    stileCella = "Default"
-                                    StileCella2 = "Default"
                                 Case 1
                                     stileCella = "BoldStyle"
                                     StileCella2 = "BoldStyle"
+                                Case Is < 6
+                                    stileCella = "Default"
+                                    StileCella2 = "Default"
                             End Select
                         End If
                         ' Odd columns take the strong style and even columns take the light one,
@@ -609,6 +609,7 @@ Public Class estrazioneDolore
                         RaiseEvent Status_Updated()
                         If Btrieve.Nativo.CRUD.QueryNativo(Of Nativo.Type_prescriz)(.directoryGarrinix, .posizioneArchivi, tabCondProb, Me.TabellaPrescrizioni, strErr) Then
                             Me.IsInitializedPrescriz = True
+                            Me.IsTabellaPrescrizioniRidotta = False
                             ' The reduction runs immediately after loading so that the full
                             ' prescription records are released before the drug list is read.
                             RiduciListaTerapie()
@@ -664,7 +665,7 @@ Public Class estrazioneDolore
                     RaiseEvent Status_Updated()
 
                     ' From here on only arrlistKeyfarm keeps what was needed from the drug list.
-                    Me.TabellaBDF.Clear()
+                    If Me.TabellaBDF IsNot Nothing Then Me.TabellaBDF.Clear()
                     Me.TabellaBDF = Nothing
                 End With
                 ' IsInitialized becomes True only when all eight steps have succeeded. Any earlier

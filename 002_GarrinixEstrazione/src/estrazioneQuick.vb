@@ -319,12 +319,12 @@ Public Class estrazioneQuick
                                 Case 6 To 9
                                     myStyleID = "CelesteStyle"
                                     myTextMassima = "CelesteStyle"
-                                Case Is < 6
-                                    myStyleID = "Default"
-                                    myTextMassima = "Default"
                                 Case 1
                                     myStyleID = "BoldStyle"
                                     myTextMassima = "BoldStyle"
+                                Case Is < 6
+                                    myStyleID = "Default"
+                                    myTextMassima = "Default"
                             End Select
                         End If
 

@@ -872,12 +872,12 @@ Public Class estrazioneSindromeMetabolica
                                 Case 6 To 9
                                     StyleEven = "CelesteStyle"
                                     StyleOdd = "CelesteStyle"
-                                Case Is < 6
-                                    StyleEven = "Default"
-                                    StyleOdd = "Default"
                                 Case 1
                                     StyleEven = "BoldStyle"
                                     StyleOdd = "BoldStyle"
+                                Case Is < 6
+                                    StyleEven = "Default"
+                                    StyleOdd = "Default"
                             End Select
                         End If
                         ' cColonna starts at 0, so odd indices fall on the 2nd, 4th … columns,
