@@ -66,6 +66,11 @@ Public Class estrazioneQuick
         Return CampiQuick
     End Function
 
+    ' Drops the tax code, first name and surname columns (indexes 2 to 4).
+    Private Function RimuoviDatiNominali(ByVal campi As String()) As String()
+        Return campi.Where(Function(v, i) i < 2 OrElse i > 4).ToArray()
+    End Function
+
 #Region "Dati Diabete"
     Public Property TabellaProblemi As List(Of Type_problemi) = Nothing
     Public Property TabellaPazienti As List(Of Type_anagpaz) = Nothing
@@ -108,7 +113,7 @@ Public Class estrazioneQuick
     Private m_fullnameDB As String
     Public ReadOnly Property fullNameDB As String
         Get
-            Return IO.Path.Combine(passDB, nomeFileDB)
+            Return IO.Path.Combine(pathDB, nomeFileDB)
         End Get
     End Property
 
@@ -253,9 +258,10 @@ Public Class estrazioneQuick
             streamWriter = IO.File.CreateText(fullFileName)
             streamWriter.Write(testoFile)
         Catch ex As Exception
-            ' A write error is shown in a message box and not rethrown, so the caller continues as
-            ' if the save had run.
+            ' A write error is shown in a message box and then rethrown, so the caller knows the
+            ' save did not complete.
             MsgBox("Errore in SalvaFileCsvNominale. " & ex.Message)
+            Throw
         Finally
             If Not streamWriter Is Nothing Then streamWriter.Close()
         End Try
@@ -349,7 +355,7 @@ Public Class estrazioneQuick
     End Sub
 
     ''' <summary>
-    ''' This uses the same header list as the nominal export. The style bands are shifted: indexes
+    ''' This uses the nominal header list without the tax code and name columns. The style bands are shifted: indexes
     ''' 0-2 are plain, 3-6 light blue, 7-30 pink and 31 and up green. Odd and even indexes alternate
     ''' the same way as in the nominal export.
     ''' </summary>
@@ -372,7 +378,7 @@ Public Class estrazioneQuick
         Try
             xlwXSheet.Table.Columns.Add(New CarlosAg.ExcelXmlWriter.WorksheetColumn(16))
             xlwXSheet.Table.Columns.Add(New CarlosAg.ExcelXmlWriter.WorksheetColumn(30))
-            myArray = getHeaderNominale()
+            myArray = RimuoviDatiNominali(getHeaderNominale())
             xlwXRow = xlwXSheet.Table.Rows.Add()
             For c = 0 To myArray.Length - 1
                 ' Unlike the nominal export, the header style here follows WithStyles.
@@ -386,7 +392,7 @@ Public Class estrazioneQuick
             For rigaPaziente = 0 To pazienti.Count - 1
                 If pazienti.Item(rigaPaziente).adesioneProgettoQuick Then
                     xlwXRow = xlwXSheet.Table.Rows.Add()
-                    myArray = Split(pazienti.Item(rigaPaziente).rigaEstrazioneQuick.getCSV(NomeMedico, DataFineEstrazione), pazienti.Item(rigaPaziente).rigaEstrazioneQuick.SeparatoreCSV)
+                    myArray = RimuoviDatiNominali(Split(pazienti.Item(rigaPaziente).rigaEstrazioneQuick.getCSV(NomeMedico, DataFineEstrazione), pazienti.Item(rigaPaziente).rigaEstrazioneQuick.SeparatoreCSV))
                     For c = 0 To myArray.Length - 1
                         myStyleID = "Default"
                         myTextMassima = "Default"
@@ -694,6 +700,7 @@ Public Class estrazioneQuick
                         m_status = "Raccolgo Prescrizioni"
                         RaiseEvent Status_Updated()
                         If Nativo.CRUD.QueryNativo(Of Type_prescriz)(.directoryGarrinix, .posizioneArchivi, myID, Me.TabellaPrescrizioni, myErr) Then
+                            IsTabellaPrescrizioniRidotta = False
                             IsInitializedPrescriz = True
                             ' The flag is set first because RiduciListaTerapie throws when
                             ' IsInitializedPrescriz is False.

@@ -131,7 +131,7 @@ Public Class estrazioneSindromeMetabolica
     Private m_fullnameDB As String
     ReadOnly Property fullNameDB As String
         Get
-            Return IO.Path.Combine(passDB, nomeFileDB)
+            Return IO.Path.Combine(pathDB, nomeFileDB)
         End Get
     End Property
 
