@@ -11,8 +11,8 @@ Public Class farmaco
         Dim err As String = Nothing
         ' Len of Nothing is 0, so a missing ATC returns here, leaving both lists as they were.
         If Len(Me.ATC) = 0 Then Exit Sub
-        ' Every failure, including missing percorsi, is caught below, leaving
-        ' listaFarmaciStessoATC empty with no error reaching the caller.
+        ' Every failure, including missing percorsi, is passed on below to the
+        ' caller as an exception.
         Try
 
 
@@ -40,6 +40,7 @@ Public Class farmaco
                 Next
             End With
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
