@@ -86,13 +86,13 @@ Public Class PazientiList
       Public Function GetStatus_ToString() As String
 
          Select Case status
-            Case setStatus.Cessato
+            Case "Cessato"
                Return "Cessato"
-            Case setStatus.Deceduto
+            Case "Deceduto"
                Return "Deceduto"
-            Case setStatus.NonAssistito
+            Case "Non Assistito"
                Return "Non Assistito"
-            Case setStatus.Normale
+            Case "Assistito"
                Return "Assistito"
             Case Else
                Return "NON DEFINITO"
@@ -193,7 +193,7 @@ Public Class PazientiList
          'This prevents someone from accidentally changing the list 
          'items at design time.
          For Each p As paziente In pazienti
-            result.Add(New vistaPaziente(p.codcli, p.anagrafica.nome, p.anagrafica.cognome, p.anagrafica.codfis, p.datiSSN.status, p.datiSSN.dataInizioAssistenzaSSN, p.datiSSN.dataFineAssistenzaSSN, p.adesioneProgettoDolore))
+            result.Add(New vistaPaziente(p.codcli, p.anagrafica.cognome, p.anagrafica.nome, p.anagrafica.codfis, p.datiSSN.status, p.datiSSN.dataInizioAssistenzaSSN, p.datiSSN.dataFineAssistenzaSSN, p.adesioneProgettoDolore))
          Next
       End If
 
@@ -228,7 +228,7 @@ Public Class PazientiList
          'This prevents someone from accidentally changing the list 
          'items at design time.
          For Each p As paziente In pazienti
-            result.Add(New vistaPaziente(p.codcli, p.anagrafica.nome, p.anagrafica.cognome, p.anagrafica.codfis, p.datiSSN.status, p.datiSSN.dataInizioAssistenzaSSN, p.datiSSN.dataFineAssistenzaSSN, p.adesioneProgettoDolore))
+            result.Add(New vistaPaziente(p.codcli, p.anagrafica.cognome, p.anagrafica.nome, p.anagrafica.codfis, p.datiSSN.status, p.datiSSN.dataInizioAssistenzaSSN, p.datiSSN.dataFineAssistenzaSSN, p.adesioneProgettoDolore))
          Next
       End If
 
@@ -247,7 +247,7 @@ Public Class problema
    ''' <summary>
    ''' A problem with no end date set keeps this far-future date.
    ''' </summary>
-   Property dataFine As Date = "31/12/2099"
+   Property dataFine As Date = #12/31/2099#
 End Class
 Public Class regione
 

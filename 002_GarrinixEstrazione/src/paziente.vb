@@ -339,7 +339,7 @@ Public Class paziente
                     ' A stored zero means no expiry and becomes 31/12/2099, so it sorts after
                     ' every real date. The literal is parsed with the current culture, which must
                     ' read day first.
-                    esenz.dataFine = IIf(el.datascst1 <> 0, Date.FromOADate(el.datascst1), CDate("31/12/2099"))
+                    esenz.dataFine = IIf(el.datascst1 <> 0, Date.FromOADate(el.datascst1), #12/31/2099#)
                     esenz.tipo = esenzione.setTipoEsenzione.status
                     ' In Visual Basic, comparing a string with Nothing treats Nothing as "", so a
                     ' slot whose code trims to empty is not added.
@@ -352,7 +352,7 @@ Public Class paziente
                     esenz.esenzioneID = el.codst2
                     esenz.nome = (New String(el.numEsTst2)).Trim(Chr(0)).Trim
 
-                    esenz.dataFine = IIf(el.datascst2 <> 0, Date.FromOADate(el.datascst2), CDate("31/12/2099"))
+                    esenz.dataFine = IIf(el.datascst2 <> 0, Date.FromOADate(el.datascst2), #12/31/2099#)
                     esenz.tipo = esenzione.setTipoEsenzione.status
                     If esenz.nome <> Nothing Then
                         esenzioni.Add(esenz)
@@ -362,7 +362,7 @@ Public Class paziente
                     esenz = New esenzione
                     esenz.esenzioneID = el.codst3
                     esenz.nome = (New String(el.numEsTst3)).Trim.Trim(Chr(0))
-                    esenz.dataFine = IIf(el.datascst3 <> 0, Date.FromOADate(el.datascst3), CDate("31/12/2099"))
+                    esenz.dataFine = IIf(el.datascst3 <> 0, Date.FromOADate(el.datascst3), #12/31/2099#)
                     esenz.tipo = esenzione.setTipoEsenzione.status
                     If esenz.nome <> Nothing Then
                         esenzioni.Add(esenz)
