@@ -44,6 +44,7 @@ Public Class Quick
     Private WithEvents estrazioneDolo As estrazioneDolore
 
     Private WithEvents estrazioneQuick As estrazioneQuick
+    Private m_pathEstrazioneQuick As String
 
     Const k_avviso_selezionare As String = "Per cominciare selezionare la cartella dove è installato Garrinix"
 
@@ -59,18 +60,22 @@ Public Class Quick
                 If statoInstallazione <> INSTALLSTATE.DEFAULT Then
 
                     Dim pathVC__ As String = Application.StartupPath + "\vcredist_x86.exe"
+                    Dim installer As Process = Nothing
                     MsgBox("E' necessario eseguire l'installazione di un componente: VC++2008")
                     If System.IO.File.Exists(pathVC__) Then
                         ' " /qb" is passed to the installer as its command-line arguments.
-                        Process.Start(pathVC__, " /qb")
+                        installer = Process.Start(pathVC__, " /qb")
                     Else
                         Dim Webpage As String = "www.vendor-downloads.example/ftp/xp/service/vcredist_x86.exe"
                         Process.Start(Webpage)
                     End If
 
                     ' The form load stays in this loop, polling every 3 seconds, until the product
-                    ' reports DEFAULT. DoEvents keeps the window responsive between polls.
+                    ' reports DEFAULT or the user stops waiting. DoEvents keeps the window responsive between polls.
                     Do Until statoInstallazione = INSTALLSTATE.DEFAULT
+                        If installer Is Nothing OrElse installer.HasExited Then
+                            If MsgBox("Installazione del componente VC++2008 non completata. Ripetere la verifica?", MsgBoxStyle.RetryCancel) = MsgBoxResult.Cancel Then Exit Do
+                        End If
                         Application.DoEvents()
                         System.Threading.Thread.Sleep(3000)
                         statoInstallazione = MsiQueryProductState("{1F1C2DFC-2D24-3E06-BCB8-725134ADF989}")
@@ -222,9 +227,8 @@ Public Class Quick
 
                 btSalvaCSV.Enabled = True
 
-                ' This save uses the Dolore path and file name settings. btSalvaCSV uses the Quick
-                ' settings.
-                .SalvaFileCsvNominale(System.IO.Path.Combine(My.Settings.DolorePathEstrazione, My.Settings.DoloreNomeFileNominale) & ".txt", m_SeparatoreCSV, True)
+                ' This save uses the Quick path and file name settings, as btSalvaCSV does.
+                .SalvaFileCsvNominale(System.IO.Path.Combine(My.Settings.QuickPathEstrazione, My.Settings.QuickNomeFile) & ".txt", m_SeparatoreCSV, True)
 
             End With
         Catch ex As Exception
@@ -285,9 +289,13 @@ Public Class Quick
         ProgressBar1.Visible = True
         m_SeparatoreCSV = Choose(My.Settings.DoloreSeparatoreElencoCSV, ";", vbTab, My.Settings.DoloreSeparatoreElencoCSVCustom)
 
-        ' The extractor is built once from PathGarrinixINI and reused. Later changes to that
-        ' setting do not rebuild it.
-        If estrazioneQuick Is Nothing Then estrazioneQuick = New estrazioneQuick(My.Settings.PathGarrinixINI)
+        ' The extractors are built from PathGarrinixINI and reused. A change to that
+        ' setting rebuilds them.
+        If estrazioneQuick Is Nothing OrElse m_pathEstrazioneQuick <> My.Settings.PathGarrinixINI Then
+            estrazioneQuick = New estrazioneQuick(My.Settings.PathGarrinixINI)
+            m_pathEstrazioneQuick = My.Settings.PathGarrinixINI
+            estrazioneDolo = Nothing
+        End If
         If estrazioneDolo Is Nothing Then estrazioneDolo = New estrazioneDolore(My.Settings.PathGarrinixINI)
         ' The start is 365 days back, not one calendar year. If 29 February falls in the span, the
         ' start is one day after the same date a year earlier.

@@ -167,6 +167,8 @@ Public Class EstrazioneTests
         AddHandler chiudi.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList().ForEach(Sub(x) x.Close())
         Trova(Of Button)(f, "btEstrazioneQuick").PerformClick()
         chiudi.Dispose()
+        ' The run's Quick CSV leaves the Dolore file (90 columns) as the Dolore run wrote it.
+        Assert.Equal(90, System.IO.File.ReadLines(Path.Combine(dir, "DoloreCronicoNominale.txt")).First().Split(";"c).Length)
         Trova(Of Button)(f, "btSalvaCSV").PerformClick()
 
         Dim righe As String() = System.IO.File.ReadAllLines(Path.Combine(dir, "Quick_Diabete.txt"))
