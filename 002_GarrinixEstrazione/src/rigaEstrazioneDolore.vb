@@ -30,9 +30,8 @@ Public Class rigaEstrazioneDolore
       .Add(m_paz.anagrafica.dataNascita.ToString("dd/MM/yyyy"))
       .Add(m_paz.anagrafica.codfis)
       .Add(m_paz.anagrafica.sesso)
-      ' DateDiff with DateInterval.Year counts calendar-year changes, not birthdays. Someone
-      ' born on 31 December is counted a year older from 1 January.
-      .Add(DateDiff(DateInterval.Year, m_paz.anagrafica.dataNascita, Date.Now))
+      ' Age in completed years: a year is added only once the birthday has been reached.
+      .Add(m_paz.anagrafica.eta)
     End With
 
     ' The anonymous variant keeps only codcli, sex and age, dropping name, birth date and fiscal
@@ -40,7 +39,7 @@ Public Class rigaEstrazioneDolore
     With m_anagraficaAnonima
       .Add(m_paz.codcli)
       .Add(m_paz.anagrafica.sesso)
-      .Add(DateDiff(DateInterval.Year, m_paz.anagrafica.dataNascita, Date.Now))
+      .Add(m_paz.anagrafica.eta)
 
     End With
   End Sub

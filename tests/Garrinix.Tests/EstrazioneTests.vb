@@ -272,6 +272,10 @@ Public Class EstrazioneTests
         Assert.Equal(G(10), p.GetLastEmoglobinaGlicata().data.ToString("dd/MM/yyyy"))
         Assert.Equal(0D, p.GetLastGlicemia().Value)
 
+        ' The Dolore row's age counts whole years: the birthday of tomorrow is still ahead.
+        p.anagrafica.dataNascita = fine.AddYears(-40).AddDays(1)
+        Assert.Equal("39", New rigaEstrazioneDolore(p).getCSVAnonimo().Split(vbTab)(2))
+
         Dim bdf As New List(Of Type_tsfbdf01) From {Farmaco(1, "A10AE04", "LANTUS"), Farmaco(2, "A10BA02", "METFORALMIN"), Farmaco(3, "A10AB01", "HUMULIN")}
         Assert.Equal({1, 3}, Garrinix.helper.KeyfarmFromATC.GetKeyfarms_byATC("A10A", bdf))
         Assert.Empty(New Garrinix.helper.KeyfarmFromATC("", bdf).KeyFarms)
