@@ -142,6 +142,7 @@ Public Class rigaEstrazioneQuick
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            Return Nothing
         End Try
 
         Return getCSV.Substring(0, getCSV.Length - 1)
