@@ -160,12 +160,12 @@ Partial Public Class BDF
                     Dim sql As String = "Select * from tSFBDF14 where codpriatt01 = {0} AND codpriatt02 >= {1} Order By codpriatt02 Asc"
                     tSFBDF14s = general.modelBDF.ExecuteStoreQuery(Of tSFBDF14)(sql, Trim(Codpriatt01), Trim(Codpriatt02)).ToList()
                 Case 11 ' cerco di prima
-                    ' Each code is bounded on its own, so a row with a lower codpriatt01 but a
-                    ' higher codpriatt02 is left out. Descending order puts the nearest preceding
+                    ' Paging backward stays on the same first ingredient and lists second
+                    ' ingredients up to the given one. Descending order puts the nearest preceding
                     ' pair first.
                     Dim tSFBDF14_query = From n In general.modelBDF.tSFBDF14s
-                                         Where Trim(n.codpriatt01) <= Trim(Codpriatt01) And Trim(n.codpriatt02) <= Trim(Codpriatt02)
-                                         Order By n.codpriatt01 Descending, n.codpriatt02 Descending
+                                         Where Trim(n.codpriatt01) = Trim(Codpriatt01) And Trim(n.codpriatt02) <= Trim(Codpriatt02)
+                                         Order By n.codpriatt02 Descending
                     tSFBDF14s = tSFBDF14_query.ToList
                 Case Else
                     ' The exact pair lookup can return several rows if the same pair is stored
