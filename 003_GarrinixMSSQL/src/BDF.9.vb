@@ -16,8 +16,10 @@ Partial Public Class BDF
     <ComVisible(False)>
     Public Function InsertBulkGeneric(Of T)(ByVal idGarrinixBDF As String, ByVal nomeTabella As String, ByRef lista As List(Of T), ByRef errore As String) As Boolean
         Dim esito As Boolean
-        Dim bulkCopy As SqlBulkCopy
+        Dim bulkCopy As SqlBulkCopy = Nothing
         Dim sql As String
+        Dim conn As SqlConnection = Nothing
+        Dim trans As SqlTransaction = Nothing
         Dim reader01 As EntityDataReader(Of tSFBDF01)
         Dim lista01 As List(Of tSFBDF01)
         Dim reader02 As EntityDataReader(Of tSFBDF02)
@@ -62,16 +64,21 @@ Partial Public Class BDF
             If nomeTabella Is Nothing OrElse Not Regex.IsMatch(nomeTabella, "^[A-Za-z0-9_\.\[\]]+$") Then
                 Throw New Exception("Nome tabella non valido: " & nomeTabella)
             End If
-            ' The DELETE runs and commits on its own, apart from the bulk copy. If anything later
-            ' in the method throws, the call returns False with the table already emptied. An
+            ' The DELETE and the bulk copy run in one transaction on one connection. If anything
+            ' later in the method throws, the call returns False and the DELETE is rolled back. An
             ' empty lista leaves the table empty and still returns True.
             sql = "DELETE FROM " & nomeTabella
-            general.modelBDF.ExecuteStoreCommand(sql, New Object() {})
+            conn = New SqlConnection(general.modelBDFConnectionString)
+            conn.Open()
+            trans = conn.BeginTransaction()
+            Using cmd As New SqlCommand(sql, conn, trans)
+                cmd.ExecuteNonQuery()
+            End Using
             ' KeepIdentity writes the identity values carried by the records instead of letting
             ' the server generate them. FireTriggers makes insert triggers run, which a bulk copy
-            ' skips by default. The copier opens its own connection from the connection string,
-            ' separate from the modelBDF context that ran the DELETE.
-            bulkCopy = New SqlBulkCopy(general.modelBDFConnectionString, SqlBulkCopyOptions.KeepIdentity Or SqlBulkCopyOptions.FireTriggers)
+            ' skips by default. The copier uses the same connection and transaction as the DELETE,
+            ' separate from the modelBDF context.
+            bulkCopy = New SqlBulkCopy(conn, SqlBulkCopyOptions.KeepIdentity Or SqlBulkCopyOptions.FireTriggers, trans)
             Dim tipo As Type = GetType(T)
             If tipo Is GetType(tSFBDF01) Then
                 ' The runtime type of lista is exactly List(Of tSFBDF01) here, and List is not
@@ -159,10 +166,12 @@ Partial Public Class BDF
                 bulkCopy.DestinationTableName = nomeTabella
                 bulkCopy.WriteToServer(readerXX)
             Else
-                ' An unhandled T is detected only here, after the DELETE has run. The handled set
+                ' An unhandled T is detected only here, after the DELETE has run, which is then
+                ' rolled back. The handled set
                 ' is 01 to 06, 09 to 16, GE and XX, which is not the same set as in UpdateGeneric.
                 Throw New Exception("Tipo non gestito: " & GetType(T).Name)
             End If
+            trans.Commit()
             ' esito stays False on every path that reaches Catch. errore is written only on
             ' failure, so a value left from an earlier call survives a successful one.
             esito = True
@@ -179,6 +188,16 @@ Partial Public Class BDF
             If general.modelBDF IsNot Nothing Then
                 general.modelBDF.Dispose()
                 general.modelBDF = Nothing
+            End If
+        Finally
+            If bulkCopy IsNot Nothing Then
+                bulkCopy.Close()
+            End If
+            If trans IsNot Nothing Then
+                trans.Dispose()
+            End If
+            If conn IsNot Nothing Then
+                conn.Dispose()
             End If
         End Try
         Return esito
