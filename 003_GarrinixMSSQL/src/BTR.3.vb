@@ -77,18 +77,21 @@ Partial Public Class BTR
                     srv.ConnectionContext.Password = pwd_
                 End If
                 srv.ConnectionContext.Connect()
+                Try
 
-                Dim dbb As Database
-                dbb = New Database(srv, db)
-                ' Loads the table list from the server before it is enumerated.
-                dbb.Refresh()
+                    Dim dbb As Database
+                    dbb = New Database(srv, db)
+                    ' Loads the table list from the server before it is enumerated.
+                    dbb.Refresh()
 
-                ' Every table of the database is emptied, whatever it holds.
-                For Each tab As Table In dbb.Tables
-                    tab.TruncateData()
-                Next
+                    ' Every table of the database is emptied, whatever it holds.
+                    For Each tab As Table In dbb.Tables
+                        tab.TruncateData()
+                    Next
 
-                srv.ConnectionContext.Disconnect()
+                Finally
+                    srv.ConnectionContext.Disconnect()
+                End Try
             End If
             ris = True
 
@@ -146,11 +149,14 @@ Partial Public Class BTR
             ' FileMode.Create overwrites an earlier export of the same table. One file per entity
             ' type.
             fs = New System.IO.FileStream(cartella & target & ".dat", FileMode.Create)
-            ser = New BinaryFormatter
-            ' BinaryFormatter throws unless the entity type is marked serializable. The whole list
-            ' is held in memory before writing.
-            ser.Serialize(fs, query)
-            fs.Close()
+            Try
+                ser = New BinaryFormatter
+                ' BinaryFormatter throws unless the entity type is marked serializable. The whole list
+                ' is held in memory before writing.
+                ser.Serialize(fs, query)
+            Finally
+                fs.Close()
+            End Try
             ser = Nothing
             ris = True
 
@@ -385,6 +391,7 @@ Partial Public Class BTR
     ''' </summary>
     Public Function CryptaTabella(idGarrinixBTR As String, idTabella As Integer, ByRef errore As String) As Boolean
         Dim trans As System.Data.Common.DbTransaction
+        Dim aperta As Boolean
 
         Using trans
             Try
@@ -392,6 +399,7 @@ Partial Public Class BTR
 
                 Me.general.SetBTRConnection(idGarrinixBTR)
                 Me.general.modelBTR.Connection.Open()
+                aperta = True
                 trans = Me.general.modelBTR.Connection.BeginTransaction
 
                 ' An idTabella outside these three cases runs no update, yet still commits and
@@ -424,11 +432,15 @@ Partial Public Class BTR
                     End If
                 End If
                 General.ScriviLog("MSSQL CryptaTabella: " & errore)
+            Finally
+                If trans IsNot Nothing Then trans.Dispose()
+                If aperta Then Me.general.modelBTR.Connection.Close()
             End Try
         End Using
     End Function
     Public Function CryptaDb(idGarrinixBTR As String, passphraseLocal As String, ByRef errore As String) As Boolean
         Dim trans As System.Data.Common.DbTransaction
+        Dim aperta As Boolean
 
         Using trans
             Try
@@ -436,6 +448,7 @@ Partial Public Class BTR
 
                 Me.general.SetBTRConnection(idGarrinixBTR)
                 Me.general.modelBTR.Connection.Open()
+                aperta = True
                 trans = Me.general.modelBTR.Connection.BeginTransaction
 
                 ' Each UPDATE has no WHERE and rewrites every row. Running this twice wraps values
@@ -462,11 +475,15 @@ Partial Public Class BTR
                     End If
                 End If
                 General.ScriviLog("MSSQL CryptaDb: " & errore)
+            Finally
+                If trans IsNot Nothing Then trans.Dispose()
+                If aperta Then Me.general.modelBTR.Connection.Close()
             End Try
         End Using
     End Function
     Public Function DecryptaDb(idGarrinixBTR As String, passphraseLocal As String, ByRef errore As String) As Boolean
         Dim trans As System.Data.Common.DbTransaction
+        Dim aperta As Boolean
 
         Using trans
             Try
@@ -474,6 +491,7 @@ Partial Public Class BTR
 
                 Me.general.SetBTRConnection(idGarrinixBTR)
                 Me.general.modelBTR.Connection.Open()
+                aperta = True
                 trans = Me.general.modelBTR.Connection.BeginTransaction
 
                 ' passphraseLocal must be the one used to encrypt. A different one yields NULL and
@@ -499,6 +517,9 @@ Partial Public Class BTR
                     End If
                 End If
                 General.ScriviLog("MSSQL DecryptaDb: " & errore)
+            Finally
+                If trans IsNot Nothing Then trans.Dispose()
+                If aperta Then Me.general.modelBTR.Connection.Close()
             End Try
         End Using
     End Function
