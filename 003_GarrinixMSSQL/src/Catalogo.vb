@@ -90,36 +90,39 @@ Public Class Catalogo
 
             server.ConnectionContext.Connect()
 
-            '--------------------------------------------------------
-            'Lettura dati del catalogo
-            '--------------------------------------------------------
-            Dim infoDataset As DataSet
+            Try
+                '--------------------------------------------------------
+                'Lettura dati del catalogo
+                '--------------------------------------------------------
+                Dim infoDataset As DataSet
 
-            ' The catalogue id is used as the database name. Doubling any "]" keeps it inside the
-            ' bracketed identifier.
-            Dim sqlRead As String = "SELECT TOP 1 * FROM [" & idCatalogo.Replace("]", "]]") & "].[dbo].[Info]"
+                ' The catalogue id is used as the database name. Doubling any "]" keeps it inside the
+                ' bracketed identifier.
+                Dim sqlRead As String = "SELECT TOP 1 * FROM [" & idCatalogo.Replace("]", "]]") & "].[dbo].[Info]"
 
-            infoDataset = server.ConnectionContext.ExecuteWithResults(sqlRead)
+                infoDataset = server.ConnectionContext.ExecuteWithResults(sqlRead)
 
-            ' Columns are read by position 0 to 9, so the Info table's column order must match
-            ' these assignments. An empty Info table makes Rows(0) throw and the function return
-            ' False.
-            infoCatalogo = New CatalogoInfo
-            infoCatalogo.nome = infoDataset.Tables(0).Rows(0).Item(0).ToString
-            infoCatalogo.tipo = infoDataset.Tables(0).Rows(0).Item(1).ToString
-            infoCatalogo.codeSystem = infoDataset.Tables(0).Rows(0).Item(2).ToString
-            infoCatalogo.codeSystemName = infoDataset.Tables(0).Rows(0).Item(3).ToString
-            infoCatalogo.codeSystemVersion = infoDataset.Tables(0).Rows(0).Item(4).ToString
-            infoCatalogo.translation_codeSystem = infoDataset.Tables(0).Rows(0).Item(5).ToString
-            infoCatalogo.translation_codeSystemName = infoDataset.Tables(0).Rows(0).Item(6).ToString
-            infoCatalogo.translation_codeSystemVersion = infoDataset.Tables(0).Rows(0).Item(7).ToString
-            infoCatalogo.autore = infoDataset.Tables(0).Rows(0).Item(8).ToString
-            infoCatalogo.data = infoDataset.Tables(0).Rows(0).Item(9).ToString
+                ' Columns are read by position 0 to 9, so the Info table's column order must match
+                ' these assignments. An empty Info table makes Rows(0) throw and the function return
+                ' False.
+                infoCatalogo = New CatalogoInfo
+                infoCatalogo.nome = infoDataset.Tables(0).Rows(0).Item(0).ToString
+                infoCatalogo.tipo = infoDataset.Tables(0).Rows(0).Item(1).ToString
+                infoCatalogo.codeSystem = infoDataset.Tables(0).Rows(0).Item(2).ToString
+                infoCatalogo.codeSystemName = infoDataset.Tables(0).Rows(0).Item(3).ToString
+                infoCatalogo.codeSystemVersion = infoDataset.Tables(0).Rows(0).Item(4).ToString
+                infoCatalogo.translation_codeSystem = infoDataset.Tables(0).Rows(0).Item(5).ToString
+                infoCatalogo.translation_codeSystemName = infoDataset.Tables(0).Rows(0).Item(6).ToString
+                infoCatalogo.translation_codeSystemVersion = infoDataset.Tables(0).Rows(0).Item(7).ToString
+                infoCatalogo.autore = infoDataset.Tables(0).Rows(0).Item(8).ToString
+                infoCatalogo.data = infoDataset.Tables(0).Rows(0).Item(9).ToString
 
-            '-------------------------------------------------------
-            'Disconnessione dal server
-            '-------------------------------------------------------
-            server.ConnectionContext.Disconnect()
+            Finally
+                '-------------------------------------------------------
+                'Disconnessione dal server
+                '-------------------------------------------------------
+                server.ConnectionContext.Disconnect()
+            End Try
 
             Return True
 
