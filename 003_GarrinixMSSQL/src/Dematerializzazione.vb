@@ -195,11 +195,11 @@ Public Class Dematerializzazione
             ' block without an exception.
             If (stato = Dematerializzazione.StatoDem.IN_ERRORE Or stato = Dematerializzazione.StatoDem.IN_WARNING) AndAlso ricetta IsNot Nothing AndAlso ricetta.Errori <> "" Then
                 If ricetta.Errori.Contains("esito") Then
-                    ' This needs at least 130 characters from "esito>" onward, or Substring throws
-                    ' and the catch reports False even though stato is already set. The value is
+                    ' At most 130 characters from "esito>" onward are read, fewer when the text
+                    ' ends sooner. The value is
                     ' the text between the first ">" and the next "<", e.g. "esito>abc</esito>..."
                     ' gives "abc". errore is written only when the tag is found.
-                    errore_interno = ricetta.Errori.Substring(ricetta.Errori.IndexOf("esito>"), 130)
+                    errore_interno = ricetta.Errori.Substring(ricetta.Errori.IndexOf("esito>"), Math.Min(130, ricetta.Errori.Length - ricetta.Errori.IndexOf("esito>")))
                     errore = errore_interno.Split(">")(1).Split("<")(0)
                 End If
             End If
@@ -326,9 +326,9 @@ Public Class Dematerializzazione
 
             If ricetta IsNot Nothing AndAlso ricetta.Errori <> "" Then
                 If ricetta.Errori.Contains("codAutenticazione") Then
-                    ' This needs at least 60 characters from "codAutenticazione>" onward,
-                    ' otherwise Substring throws and the function returns False.
-                    errore_interno = ricetta.Errori.Substring(ricetta.Errori.IndexOf("codAutenticazione>"), 60)
+                    ' At most 60 characters from "codAutenticazione>" onward are read,
+                    ' fewer when the text ends sooner.
+                    errore_interno = ricetta.Errori.Substring(ricetta.Errori.IndexOf("codAutenticazione>"), Math.Min(60, ricetta.Errori.Length - ricetta.Errori.IndexOf("codAutenticazione>")))
                     codiceAutenticazione = errore_interno.Split(">")(1).Split("<")(0)
                 End If
             End If

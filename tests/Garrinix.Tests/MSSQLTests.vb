@@ -132,9 +132,10 @@ Public Class MSSQLTests
         r.Errori = "<esito>9999</esito>"
         Assert.True(dem.QueryCodiceAutenticazioneRicettaDem(r, codice, errore))
         Assert.Equal("", codice)
-        ' Fewer than 60 characters from the tag on: the reply is rejected.
+        ' Fewer than 60 characters from the tag on: the code is still read.
         r.Errori = "<codAutenticazione>12</codAutenticazione>"
-        Assert.False(dem.QueryCodiceAutenticazioneRicettaDem(r, codice, errore))
+        Assert.True(dem.QueryCodiceAutenticazioneRicettaDem(r, codice, errore), errore)
+        Assert.Equal("12", codice)
     End Sub
 
     <Fact>
