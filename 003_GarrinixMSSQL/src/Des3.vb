@@ -34,7 +34,7 @@ Public Class Des3
             For i As Integer = 0 To j.Length - 1
                 If Not Asc(j(i)) = 0 Then
                     ReDim Preserve chararray(chararray.Length)
-                    chararray(i) = j(i)
+                    chararray(chararray.Length - 2) = j(i)
                 End If
             Next
             ReDim Preserve chararray(chararray.Length - 2)
