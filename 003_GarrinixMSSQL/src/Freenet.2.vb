@@ -145,6 +145,8 @@ Partial Public Class Freenet
             querystring = "Select * from raf where codcli = " & codcli.ToString
             queryrafList = general.modelBTR.ExecuteStoreQuery(Of raf)(querystring).ToList
             For Each queryraf In queryrafList
+                querySFBDF01minsan = Nothing
+                querySfbdf04dexatc = Nothing
 
                 querystring = "Select * from tSFBDF01 where keyfarm = " & queryraf.KeyFarm.ToString
                 querySFBDF01 = general.modelBDF.ExecuteStoreQuery(Of tSFBDF01)(querystring).FirstOrDefault
