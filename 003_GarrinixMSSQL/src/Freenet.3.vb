@@ -158,7 +158,7 @@ Partial Public Class Freenet
                     ' IIf evaluates both branches, so Datareg is converted even when the empty
                     ' string is chosen, and a serial outside the OLE Automation range throws
                     ' here.
-                    data = IIf(r.Data <> 0,
+                    data = IIf(resEsdat1.Datareg <> 0,
                                     Date.FromOADate(resEsdat1.Datareg).ToString("yyyyMMdd"),
                                         "")
                     valore = btrTrim(resEsdat1.Esito)
@@ -217,12 +217,14 @@ Partial Public Class Freenet
 
                             rsEsLab = (From es In general.modelBTR.ExecuteStoreQuery(Of EsLab)(vetcodesLab1, btrTrim(rsEsdat2.Codes))).FirstOrDefault
 
-                            ' When the component is missing from EsLab, the code and
-                            ' description from the previous lookup carry over into this
-                            ' analita.
+                            ' When the component is missing from EsLab, this analita is
+                            ' sent with an empty code and description.
                             If rsEsLab IsNot Nothing Then
                                 dexes = btrTrim(rsEsLab.DexEs)
                                 codNaz = btrTrim(rsEsLab.CodNaz)
+                            Else
+                                dexes = ""
+                                codNaz = ""
                             End If
 
 
