@@ -111,7 +111,7 @@ Partial Public Class Freenet
                 testosintetico = Left(c.testo, 100)
                 ' Any disattiva other than "S" uses the table description. "S" uses the first
                 ' 100 characters of the certificate text instead.
-                If sele.disattiva.ToUpper <> "S" Then
+                If sele.disattiva Is Nothing OrElse sele.disattiva.ToUpper <> "S" Then
                     DexCert = sele.dexCert
                 Else
                     DexCert = testosintetico
