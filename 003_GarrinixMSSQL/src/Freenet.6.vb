@@ -132,7 +132,12 @@ Partial Public Class Freenet
                     dz.diagnosi = codiceICD9
                     dz.status = stat
                     modelBTR.problemis.AddObject(dz)
-                    res = modelBTR.SaveChanges
+                    Try
+                        res = modelBTR.SaveChanges
+                    Catch
+                        modelBTR.Detach(dz)
+                        Throw
+                    End Try
 
                     If res <> 1 Then
                         Throw New Exception("ERRORE: in inserimento record. Il conteggio dei record non corrisponde. (" & res.ToString & ")")
@@ -229,7 +234,12 @@ Partial Public Class Freenet
                     zx.diagnosi = diagnosi
                     zx.commento = commento
                     modelBTR.diarios.AddObject(zx)
-                    res = modelBTR.SaveChanges
+                    Try
+                        res = modelBTR.SaveChanges
+                    Catch
+                        modelBTR.Detach(zx)
+                        Throw
+                    End Try
 
                     If res <> 1 Then
                         Throw New Exception("ERRORE: in inserimento record. Il conteggio dei record non corrisponde. (" & res.ToString & ")")
