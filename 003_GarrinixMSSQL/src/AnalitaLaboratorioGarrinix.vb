@@ -45,7 +45,7 @@ Public Class AnalitaLaboratorioGarrinix
         Set
             ' A key change is reported only when the value differs, since the framework rejects
             ' key changes on tracked entities.
-            If (Me._CodiceComponente <> Value) Then
+            If Not String.Equals(Me._CodiceComponente, Value) Then
                 Me.ReportPropertyChanging("CodiceComponente")
                 Me._CodiceComponente = StructuralObject.SetValidValue(Value, false)
                 Me.ReportPropertyChanged("CodiceComponente")

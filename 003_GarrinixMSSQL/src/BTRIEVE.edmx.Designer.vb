@@ -31,7 +31,7 @@ Public Class tabmal
             Return Me._codmal
         End Get
         Set
-            If (Me._codmal <> value) Then
+            If Not String.Equals(Me._codmal, value) Then
                 Me.ReportPropertyChanging("codmal")
                 Me._codmal = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("codmal")
@@ -155,7 +155,7 @@ Public Class tabMRare
             Return Me._codreg
         End Get
         Set
-            If (Me._codreg <> value) Then
+            If Not String.Equals(Me._codreg, value) Then
                 Me.ReportPropertyChanging("codreg")
                 Me._codreg = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("codreg")
@@ -245,7 +245,7 @@ Public Class TabPos
             Return Me._Dex
         End Get
         Set
-            If (Me._Dex <> value) Then
+            If Not String.Equals(Me._Dex, value) Then
                 Me.ReportPropertyChanging("Dex")
                 Me._Dex = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("Dex")
@@ -318,7 +318,7 @@ Public Class tabriabil
             Return Me._cod
         End Get
         Set
-            If (Me._cod <> value) Then
+            If Not String.Equals(Me._cod, value) Then
                 Me.ReportPropertyChanging("cod")
                 Me._cod = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("cod")
@@ -512,7 +512,7 @@ Public Class tabterm
             Return Me._tipo
         End Get
         Set
-            If (Me._tipo <> value) Then
+            If Not String.Equals(Me._tipo, value) Then
                 Me.ReportPropertyChanging("tipo")
                 Me._tipo = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("tipo")
@@ -531,7 +531,7 @@ Public Class tabterm
             Return Me._malattia
         End Get
         Set
-            If (Me._malattia <> value) Then
+            If Not String.Equals(Me._malattia, value) Then
                 Me.ReportPropertyChanging("malattia")
                 Me._malattia = Global.System.Data.Objects.DataClasses.StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("malattia")

@@ -41,7 +41,7 @@ Public Class DiaStru
             Return Me._CoddSt
         End Get
         Set
-            If (Me._CoddSt <> Value) Then
+            If Not String.Equals(Me._CoddSt, Value) Then
                 Me.ReportPropertyChanging("CoddSt")
                 Me._CoddSt = StructuralObject.SetValidValue(Value, False)
                 Me.ReportPropertyChanged("CoddSt")
@@ -408,7 +408,7 @@ Public Class docRelaz
             Return Me._docnome
         End Get
         Set
-            If (Me._docnome <> Value) Then
+            If Not String.Equals(Me._docnome, Value) Then
                 Me.ReportPropertyChanging("docnome")
                 Me._docnome = StructuralObject.SetValidValue(Value, false)
                 Me.ReportPropertyChanged("docnome")
@@ -561,7 +561,7 @@ Public Class dypl_agg
             Return Me._scodbra
         End Get
         Set
-            If (Me._scodbra <> Value) Then
+            If Not String.Equals(Me._scodbra, Value) Then
                 Me.ReportPropertyChanging("scodbra")
                 Me._scodbra = StructuralObject.SetValidValue(Value, false)
                 Me.ReportPropertyChanged("scodbra")
@@ -576,7 +576,7 @@ Public Class dypl_agg
             Return Me._scodvoc
         End Get
         Set
-            If (Me._scodvoc <> Value) Then
+            If Not String.Equals(Me._scodvoc, Value) Then
                 Me.ReportPropertyChanging("scodvoc")
                 Me._scodvoc = StructuralObject.SetValidValue(Value, false)
                 Me.ReportPropertyChanged("scodvoc")

@@ -61,7 +61,7 @@ Public Class CatalogoInfo
         Set
             ' A key change is reported only when the value differs. A Nothing nome on a fresh
             ' object is therefore skipped rather than rejected.
-            If (Me._nome <> Value) Then
+            If Not String.Equals(Me._nome, Value) Then
                 Me.ReportPropertyChanging("nome")
                 Me._nome = StructuralObject.SetValidValue(Value, false)
                 Me.ReportPropertyChanged("nome")

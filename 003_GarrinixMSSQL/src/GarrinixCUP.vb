@@ -47,9 +47,9 @@ Public Class GarrinixCUP
         End Get
         Set
             ' The framework rejects a key change on a tracked entity, so reassigning the same key
-            ' must not report a change. VB compares Nothing and "" as equal, so assigning "" to a
-            ' fresh object leaves the field Nothing and reports nothing.
-            If (Me._tpoiatros <> Value) Then
+            ' must not report a change. String.Equals keeps Nothing and "" apart, so assigning "" to a
+            ' fresh object sets the field and reports the change.
+            If Not String.Equals(Me._tpoiatros, Value) Then
                 Me.ReportPropertyChanging("tpoiatros")
                 Me._tpoiatros = StructuralObject.SetValidValue(Value, false)
                 Me.ReportPropertyChanged("tpoiatros")
@@ -64,7 +64,7 @@ Public Class GarrinixCUP
             Return Me._codiatros
         End Get
         Set
-            If (Me._codiatros <> Value) Then
+            If Not String.Equals(Me._codiatros, Value) Then
                 Me.ReportPropertyChanging("codiatros")
                 Me._codiatros = StructuralObject.SetValidValue(Value, false)
                 Me.ReportPropertyChanged("codiatros")

@@ -37,7 +37,7 @@ Public Class ageapp
             Return Me._med_codreg
         End Get
         Set
-            If (Me._med_codreg <> value) Then
+            If Not String.Equals(Me._med_codreg, value) Then
                 Me.ReportPropertyChanging("med_codreg")
                 Me._med_codreg = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("med_codreg")
@@ -94,7 +94,7 @@ Public Class ageapp
             Return Me._app_orario
         End Get
         Set
-            If (Me._app_orario <> value) Then
+            If Not String.Equals(Me._app_orario, value) Then
                 Me.ReportPropertyChanging("app_orario")
                 Me._app_orario = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("app_orario")
@@ -303,7 +303,7 @@ Public Class agepit
             Return Me._med_codreg
         End Get
         Set
-            If (Me._med_codreg <> value) Then
+            If Not String.Equals(Me._med_codreg, value) Then
                 Me.ReportPropertyChanging("med_codreg")
                 Me._med_codreg = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("med_codreg")
@@ -450,7 +450,7 @@ Public Class agepre
             Return Me._med_codreg
         End Get
         Set
-            If (Me._med_codreg <> value) Then
+            If Not String.Equals(Me._med_codreg, value) Then
                 Me.ReportPropertyChanging("med_codreg")
                 Me._med_codreg = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("med_codreg")
@@ -507,7 +507,7 @@ Public Class agepre
             Return Me._app_orario
         End Get
         Set
-            If (Me._app_orario <> value) Then
+            If Not String.Equals(Me._app_orario, value) Then
                 Me.ReportPropertyChanging("app_orario")
                 Me._app_orario = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("app_orario")
@@ -616,7 +616,7 @@ Public Class agerip
             Return Me._med_codreg
         End Get
         Set
-            If (Me._med_codreg <> value) Then
+            If Not String.Equals(Me._med_codreg, value) Then
                 Me.ReportPropertyChanging("med_codreg")
                 Me._med_codreg = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("med_codreg")
@@ -654,7 +654,7 @@ Public Class agerip
             Return Me._rip_perrip
         End Get
         Set
-            If (Me._rip_perrip <> value) Then
+            If Not String.Equals(Me._rip_perrip, value) Then
                 Me.ReportPropertyChanging("rip_perrip")
                 Me._rip_perrip = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("rip_perrip")
@@ -673,7 +673,7 @@ Public Class agerip
             Return Me._rip_tporip
         End Get
         Set
-            If (Me._rip_tporip <> value) Then
+            If Not String.Equals(Me._rip_tporip, value) Then
                 Me.ReportPropertyChanging("rip_tporip")
                 Me._rip_tporip = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("rip_tporip")
@@ -711,7 +711,7 @@ Public Class agerip
             Return Me._rip_exacta
         End Get
         Set
-            If (Me._rip_exacta <> value) Then
+            If Not String.Equals(Me._rip_exacta, value) Then
                 Me.ReportPropertyChanging("rip_exacta")
                 Me._rip_exacta = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("rip_exacta")

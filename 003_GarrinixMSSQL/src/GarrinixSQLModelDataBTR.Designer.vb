@@ -500,7 +500,7 @@ Public Class ioarc05
             Return Me._codice_branca
         End Get
         Set
-            If (Me._codice_branca <> value) Then
+            If Not String.Equals(Me._codice_branca, value) Then
                 Me.ReportPropertyChanging("codice_branca")
                 Me._codice_branca = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("codice_branca")
@@ -584,7 +584,7 @@ Public Class ioarc06
             Return Me._cod_esenz
         End Get
         Set
-            If (Me._cod_esenz <> value) Then
+            If Not String.Equals(Me._cod_esenz, value) Then
                 Me.ReportPropertyChanging("cod_esenz")
                 Me._cod_esenz = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("cod_esenz")
@@ -603,7 +603,7 @@ Public Class ioarc06
             Return Me._cod_esame
         End Get
         Set
-            If (Me._cod_esame <> value) Then
+            If Not String.Equals(Me._cod_esame, value) Then
                 Me.ReportPropertyChanging("cod_esame")
                 Me._cod_esame = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("cod_esame")

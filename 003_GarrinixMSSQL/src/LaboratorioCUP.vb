@@ -42,7 +42,7 @@ Public Class LaboratorioCUP
         Set
             ' The guard lets the same key be reassigned on a tracked entity without reporting a
             ' key change.
-            If (Me._CODICE_LABORATORIO <> Value) Then
+            If Not String.Equals(Me._CODICE_LABORATORIO, Value) Then
                 Me.ReportPropertyChanging("CODICE_LABORATORIO")
                 Me._CODICE_LABORATORIO = StructuralObject.SetValidValue(Value, false)
                 Me.ReportPropertyChanged("CODICE_LABORATORIO")

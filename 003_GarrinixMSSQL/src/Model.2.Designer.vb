@@ -422,7 +422,7 @@ Public Class FattRisc
             Return Me._rischio
         End Get
         Set
-            If (Me._rischio <> value) Then
+            If Not String.Equals(Me._rischio, value) Then
                 Me.ReportPropertyChanging("rischio")
                 Me._rischio = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("rischio")

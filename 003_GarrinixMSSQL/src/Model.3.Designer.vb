@@ -40,7 +40,7 @@ Public Class pdreg
             Return Me._regpdg
         End Get
         Set
-            If (Me._regpdg <> value) Then
+            If Not String.Equals(Me._regpdg, value) Then
                 Me.ReportPropertyChanging("regpdg")
                 Me._regpdg = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("regpdg")
@@ -56,7 +56,7 @@ Public Class pdreg
             Return Me._regcod
         End Get
         Set
-            If (Me._regcod <> value) Then
+            If Not String.Equals(Me._regcod, value) Then
                 Me.ReportPropertyChanging("regcod")
                 Me._regcod = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("regcod")

@@ -261,7 +261,7 @@ Public Class tSFBDFGE
         Set
             ' The group code is the key. The same guard applies: reassigning an equal code
             ' sends no notice.
-            If (Me._codGE <> Value) Then
+            If Not String.Equals(Me._codGE, Value) Then
                 Me.ReportPropertyChanging("codGE")
                 ' A group code of Nothing is rejected once the guard lets the call through.
                 Me._codGE = StructuralObject.SetValidValue(Value, false)

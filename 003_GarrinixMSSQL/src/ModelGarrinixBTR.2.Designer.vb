@@ -522,7 +522,7 @@ Partial Public Class sko65_tt
             Return Me._tipologia
         End Get
         Set
-            If (Me._tipologia <> value) Then
+            If Not String.Equals(Me._tipologia, value) Then
                 Me.ReportPropertyChanging("tipologia")
                 Me._tipologia = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("tipologia")

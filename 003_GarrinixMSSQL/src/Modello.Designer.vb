@@ -46,7 +46,7 @@ Partial Public Class ra
             Return Me._tipo
         End Get
         Set
-            If (Me._tipo <> value) Then
+            If Not String.Equals(Me._tipo, value) Then
                 Me.ReportPropertyChanging("tipo")
                 Me._tipo = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("tipo")
@@ -156,7 +156,7 @@ Partial Public Class raesiti
             Return Me._raecod
         End Get
         Set
-            If (Me._raecod <> value) Then
+            If Not String.Equals(Me._raecod, value) Then
                 Me.ReportPropertyChanging("raecod")
                 Me._raecod = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("raecod")
@@ -544,7 +544,7 @@ Partial Public Class Regioni
             Return Me._codRegione
         End Get
         Set
-            If (Me._codRegione <> value) Then
+            If Not String.Equals(Me._codRegione, value) Then
                 Me.ReportPropertyChanging("codRegione")
                 Me._codRegione = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("codRegione")
@@ -773,7 +773,7 @@ Partial Public Class ricettari
             Return Me._codice
         End Get
         Set
-            If (Me._codice <> value) Then
+            If Not String.Equals(Me._codice, value) Then
                 Me.ReportPropertyChanging("codice")
                 Me._codice = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("codice")

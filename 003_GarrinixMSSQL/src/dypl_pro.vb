@@ -42,7 +42,7 @@ Public Class dypl_pro
         Set
             ' The equality check keeps a same-value assignment from raising notifications. Change
             ' tracking refuses a key edit on an attached object, so only a real change reaches it.
-            If (Me._codice <> value) Then
+            If Not String.Equals(Me._codice, value) Then
                 ' Changing must run before the field is written so the tracker can record the
                 ' original value. Changed, after the write, marks the property modified.
                 Me.ReportPropertyChanging("codice")

@@ -58,7 +58,7 @@ Public Class dypl_sez
         Set
             ' The equality check lets the current key be reassigned without raising notifications.
             ' A real change to the key of an attached object is refused by change tracking.
-            If (Me._scodice <> value) Then
+            If Not String.Equals(Me._scodice, value) Then
                 Me.ReportPropertyChanging("scodice")
                 Me._scodice = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("scodice")

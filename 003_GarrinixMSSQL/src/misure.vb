@@ -352,7 +352,7 @@ Public Class note
         Set(ByVal value As String)
             ' As with braccio, Nothing and "" compare equal here, so a new note created with
             ' chiave "" keeps Nothing.
-            If (Me._chiave <> value) Then
+            If Not String.Equals(Me._chiave, value) Then
                 Me.ReportPropertyChanging("chiave")
                 Me._chiave = StructuralObject.SetValidValue(value, false)
                 Me.ReportPropertyChanged("chiave")

@@ -37,7 +37,7 @@ Public Class pvarie
             Return Me._nome
         End Get
         Set
-            If (Me._nome <> Value) Then
+            If Not String.Equals(Me._nome, Value) Then
                 Me.ReportPropertyChanging("nome")
                 Me._nome = StructuralObject.SetValidValue(Value, false)
                 Me.ReportPropertyChanged("nome")
