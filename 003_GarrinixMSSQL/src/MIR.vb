@@ -144,6 +144,7 @@ Public Class MIR
         Try
             Call generale.SetModelConnection(passaA)
 
+            Using tx As New System.Transactions.TransactionScope
             'svuoto la tabella dei pazienti
             For Each c As PazienteMEF In generale.model.PazientiMEF
                 generale.model.PazientiMEF.DeleteObject(c)
@@ -177,8 +178,10 @@ Public Class MIR
             If record <> pazienti.Length Then
                 Throw New Exception("Errore in inserimento record pazienti. Il conteggio dei record non corrisponde.")
             Else
+                tx.Complete()
                 result = True
             End If
+            End Using
 
         Catch ex As Exception
             errore = ex.Message
@@ -278,6 +281,8 @@ Public Class MIR
         Try
             Call generale.SetModelConnection(passaA)
 
+            Using tx As New System.Transactions.TransactionScope
+
             'svuoto la tabella
             For Each e As EsenzioneMEF In generale.model.EsenzioniMEF
                 generale.model.EsenzioniMEF.DeleteObject(e)
@@ -302,11 +307,13 @@ Public Class MIR
             Next
 
             record = generale.model.SaveChanges
-            If record > 0 Then
+            If record > 0 OrElse Not listaDoc.Elements(listaName).Elements.Any Then
+                tx.Complete()
                 result = True
             Else
                 Throw New Exception("Errore in inserimento record esenzioni. Il conteggio dei record non corrisponde.")
             End If
+            End Using
 
         Catch ex As Exception
             errore = ex.Message
