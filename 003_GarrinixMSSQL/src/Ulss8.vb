@@ -72,7 +72,7 @@ Public Class Ulss8
                 Dim unicodePreamble As String = System.Text.Encoding.UTF8.GetString(System.Text.Encoding.UTF8.GetPreamble())
 
                 'rimozione preamble se presente
-                If oldMessaggio.StartsWith(unicodePreamble) Then
+                If oldMessaggio.StartsWith(unicodePreamble, StringComparison.Ordinal) Then
                     oldMessaggio = oldMessaggio.Remove(0, unicodePreamble.Length)
                 End If
                 Dim impostazioniLettura As New XmlReaderSettings()
