@@ -42,13 +42,14 @@ Public Class dbGARRINIX
             ' destination's insert triggers run, which bulk copy skips by default.
             Dim s As SqlBulkCopyOptions = SqlBulkCopyOptions.KeepIdentity Or SqlBulkCopyOptions.FireTriggers
 
-            Dim bc As SqlBulkCopy = New SqlBulkCopy(general.modelBTRConnectionString, s)
+            Using bc As SqlBulkCopy = New SqlBulkCopy(general.modelBTRConnectionString, s)
 
-            bc.BulkCopyTimeout = timeout
+                bc.BulkCopyTimeout = timeout
 
-            bc.DestinationTableName = nomeTabella
+                bc.DestinationTableName = nomeTabella
 
-            bc.WriteToServer(dt)
+                bc.WriteToServer(dt)
+            End Using
 
             Return True
         Catch ex As Exception
@@ -84,9 +85,9 @@ Public Class dbGARRINIX
             errore = "SbiancaMetadatiDiRicetteCDA2: " & ex.Message
             If ex.InnerException IsNot Nothing Then errore = errore & " " & ex.InnerException.Message
             General.ScriviLog(errore)
-            If general.modelBTR IsNot Nothing Then
-                general.modelBTR.Dispose()
-                general.modelBTR = Nothing
+            If general.model IsNot Nothing Then
+                general.model.Dispose()
+                general.model = Nothing
             End If
             Return False
         End Try
