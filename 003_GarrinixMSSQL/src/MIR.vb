@@ -145,42 +145,42 @@ Public Class MIR
             Call generale.SetModelConnection(passaA)
 
             Using tx As New System.Transactions.TransactionScope
-            'svuoto la tabella dei pazienti
-            For Each c As PazienteMEF In generale.model.PazientiMEF
-                generale.model.PazientiMEF.DeleteObject(c)
-            Next
+                'svuoto la tabella dei pazienti
+                For Each c As PazienteMEF In generale.model.PazientiMEF
+                    generale.model.PazientiMEF.DeleteObject(c)
+                Next
 
-            'commit della cancellazione
-            generale.model.SaveChanges()
+                'commit della cancellazione
+                generale.model.SaveChanges()
 
-            'ora inserisco tutti i record
-            For Each p In pazienti
-                Dim pm As New PazienteMEF
-                pm.codAsl = p.codAsl
-                pm.codAslResASL = p.codAslResASL
-                pm.codAslResAT = p.codAslResAT
-                pm.codFiscAss = p.codFiscAss
-                pm.codReg = p.codReg
-                pm.codRegResASL = p.codRegResASL
-                pm.codRegResAT = p.codRegResAT
-                pm.cognome = p.cognome
-                pm.dataFineAssistenza = DataDaStringa(p.dataFineAssistenza)
-                pm.dataFineAssistenzaSSN = DataDaStringa(p.dataFineAssistenzaSSN)
-                pm.dataInizioAssistenza = DataDaStringa(p.dataInizioAssistenza)
-                pm.nome = p.nome
+                'ora inserisco tutti i record
+                For Each p In pazienti
+                    Dim pm As New PazienteMEF
+                    pm.codAsl = p.codAsl
+                    pm.codAslResASL = p.codAslResASL
+                    pm.codAslResAT = p.codAslResAT
+                    pm.codFiscAss = p.codFiscAss
+                    pm.codReg = p.codReg
+                    pm.codRegResASL = p.codRegResASL
+                    pm.codRegResAT = p.codRegResAT
+                    pm.cognome = p.cognome
+                    pm.dataFineAssistenza = DataDaStringa(p.dataFineAssistenza)
+                    pm.dataFineAssistenzaSSN = DataDaStringa(p.dataFineAssistenzaSSN)
+                    pm.dataInizioAssistenza = DataDaStringa(p.dataInizioAssistenza)
+                    pm.nome = p.nome
 
-                Call generale.model.PazientiMEF.AddObject(pm)
-            Next
+                    Call generale.model.PazientiMEF.AddObject(pm)
+                Next
 
-            Dim record As Integer = generale.model.SaveChanges
-            ' The saved count must equal the input length. An empty array saves 0 rows and is
-            ' accepted.
-            If record <> pazienti.Length Then
-                Throw New Exception("Errore in inserimento record pazienti. Il conteggio dei record non corrisponde.")
-            Else
-                tx.Complete()
-                result = True
-            End If
+                Dim record As Integer = generale.model.SaveChanges
+                ' The saved count must equal the input length. An empty array saves 0 rows and is
+                ' accepted.
+                If record <> pazienti.Length Then
+                    Throw New Exception("Errore in inserimento record pazienti. Il conteggio dei record non corrisponde.")
+                Else
+                    tx.Complete()
+                    result = True
+                End If
             End Using
 
         Catch ex As Exception
@@ -283,36 +283,36 @@ Public Class MIR
 
             Using tx As New System.Transactions.TransactionScope
 
-            'svuoto la tabella
-            For Each e As EsenzioneMEF In generale.model.EsenzioniMEF
-                generale.model.EsenzioniMEF.DeleteObject(e)
-            Next
+                'svuoto la tabella
+                For Each e As EsenzioneMEF In generale.model.EsenzioniMEF
+                    generale.model.EsenzioniMEF.DeleteObject(e)
+                Next
 
-            'commit della cancellazione
-            generale.model.SaveChanges()
+                'commit della cancellazione
+                generale.model.SaveChanges()
 
-            'inserisco le nuove esenzioni
-            For Each esenzione As XElement In listaDoc.Elements(listaName).Elements
-                Dim es As New EsenzioneMEF
-                es.id = Guid.NewGuid
-                es.codiceFiscale = esenzione.Element("codicefiscale").Value
-                es.cognome = esenzione.Element("cognome").Value
-                es.nome = esenzione.Element("nome").Value
-                es.codiceEsenzione = esenzione.Element("codiceEsenzione").Value
-                ' String-to-Date conversion uses the current culture.
-                es.dataInizio = esenzione.Element("dataInizioEsenzione").Value
-                es.dataFine = esenzione.Element("dataFineEsenzione").Value
+                'inserisco le nuove esenzioni
+                For Each esenzione As XElement In listaDoc.Elements(listaName).Elements
+                    Dim es As New EsenzioneMEF
+                    es.id = Guid.NewGuid
+                    es.codiceFiscale = esenzione.Element("codicefiscale").Value
+                    es.cognome = esenzione.Element("cognome").Value
+                    es.nome = esenzione.Element("nome").Value
+                    es.codiceEsenzione = esenzione.Element("codiceEsenzione").Value
+                    ' String-to-Date conversion uses the current culture.
+                    es.dataInizio = esenzione.Element("dataInizioEsenzione").Value
+                    es.dataFine = esenzione.Element("dataFineEsenzione").Value
 
-                Call generale.model.EsenzioniMEF.AddObject(es)
-            Next
+                    Call generale.model.EsenzioniMEF.AddObject(es)
+                Next
 
-            record = generale.model.SaveChanges
-            If record > 0 OrElse Not listaDoc.Elements(listaName).Elements.Any Then
-                tx.Complete()
-                result = True
-            Else
-                Throw New Exception("Errore in inserimento record esenzioni. Il conteggio dei record non corrisponde.")
-            End If
+                record = generale.model.SaveChanges
+                If record > 0 OrElse Not listaDoc.Elements(listaName).Elements.Any Then
+                    tx.Complete()
+                    result = True
+                Else
+                    Throw New Exception("Errore in inserimento record esenzioni. Il conteggio dei record non corrisponde.")
+                End If
             End Using
 
         Catch ex As Exception
@@ -519,129 +519,129 @@ Public Class MIR
 
             'Iniziamo la transaction
             Using tx As New System.Transactions.TransactionScope
-                'Entriamo nel cuore della procedura di consumo
-                Dim c, agp, pag, ago As String
-                Dim nnn As Long
-                Dim finito As Boolean
-                Dim numero As String
+                    'Entriamo nel cuore della procedura di consumo
+                    Dim c, agp, pag, ago As String
+                    Dim nnn As Long
+                    Dim finito As Boolean
+                    Dim numero As String
 
-                'Leggiamo la tabella di configurazione
-                Dim rj As IQueryable(Of Config) = generale.model.Config.Where(Function(p) p.Nome = "NREProssimo")
-                ' Exactly one NREProssimo row is required. The value used is this one, read inside
-                ' the scope, not the one checked above.
-                If rj.Count <> 1 Then Throw New Exception("Manca il parametro NREProssimo nella tabella MSSQL Config")
-                ' NRE is assigned before the later checks. On a False return it may still hold a
-                ' value, so callers must test the result, not NRE.
-                NRE = rj.First.Valore
-                ' The NRE is 15 characters: a 5-character prefix, a 1-character batch identifier,
-                ' then 9 characters split between batch code and counter. For example, identifier
-                ' "1" gives 6 + 3.
-                If NRE.Length <> 15 Then Throw New Exception("Errore: NRE di lunghezza diversa da 15 caratteri")
+                    'Leggiamo la tabella di configurazione
+                    Dim rj As IQueryable(Of Config) = generale.model.Config.Where(Function(p) p.Nome = "NREProssimo")
+                    ' Exactly one NREProssimo row is required. The value used is this one, read inside
+                    ' the scope, not the one checked above.
+                    If rj.Count <> 1 Then Throw New Exception("Manca il parametro NREProssimo nella tabella MSSQL Config")
+                    ' NRE is assigned before the later checks. On a False return it may still hold a
+                    ' value, so callers must test the result, not NRE.
+                    NRE = rj.First.Valore
+                    ' The NRE is 15 characters: a 5-character prefix, a 1-character batch identifier,
+                    ' then 9 characters split between batch code and counter. For example, identifier
+                    ' "1" gives 6 + 3.
+                    If NRE.Length <> 15 Then Throw New Exception("Errore: NRE di lunghezza diversa da 15 caratteri")
 
-                'Dividiamo ora il NRE nei vari pezzi
-                c = NRE.Substring(0, 5)
-                agp = NRE.Substring(5, 1)
-                ' The identifier sets the split of the last 9 characters: 0 gives 7+2, 1 gives
-                ' 6+3, 2 gives 5+4 and 3 gives 4+5. Any other value aborts the call.
-                Select Case agp
-                    Case "0"
-                        ago = NRE.Substring(6, 7)
-                        pag = NRE.Substring(13, 2)
-                        ' An all-nines counter marks the last number of the batch. It is still
-                        ' handed out now, and the number stored for the next call comes from a new
-                        ' batch.
-                        If pag = "99" Then finito = True
-                    Case "1"
-                        ago = NRE.Substring(6, 6)
-                        pag = NRE.Substring(12, 3)
-                        If pag = "999" Then finito = True
-                    Case "2"
-                        ago = NRE.Substring(6, 5)
-                        pag = NRE.Substring(11, 4)
-                        If pag = "9999" Then finito = True
-                    Case "3"
-                        ago = NRE.Substring(6, 4)
-                        pag = NRE.Substring(10, 5)
-                        If pag = "99999" Then finito = True
-                    Case "4"
-                        Throw New Exception("Errore: Identificativo lotto non riconosciuto: " & agp & " -  NRE:" & NRE)
-                    Case Else
-                        Throw New Exception("Errore: Identificativo lotto non riconosciuto: " & agp & " -  NRE:" & NRE)
-                End Select
-
-                'si passa agp e ago e prosegue
-                'pag è la numerazione da incrementare continuamente
-
-                If Not finito Then
-                    'cerchiamo il numeratore pag e lo incrementiamo di 1
-                    nnn = Convert.ToInt64(pag) + 1
-                    numero = nnn.ToString
-                    While numero.Length < pag.Length
-                        numero = "0" & numero
-                    End While
-                    pag = numero
-                Else
-                    'siamo a fine numerazione
-
-                    'prendiamo il codice del nuovo lotto
-                    Dim query8 As IQueryable(Of LottoNRE) = From p In generale.model.LottiNRE
-                                                            Where p.codLotto = ago And p.identificativoLotto = agp
-                                                            Select p
-                    ' Exactly one batch must match both code and identifier. Zero or several
-                    ' matches fail the whole call.
-                    If query8.Count <> 1 Then Throw New Exception("Errore: Piu' di un lotto con lo stesso codice: " & ago & " e id: " & agp & " -  NRE:" & NRE)
-                    Dim lott As LottoNRE = query8.First
-                    'aggiorna
-                    lott.lottoEsaurito = True
-                    lott.dataEsaurimento = Now()
-                    ' This save is inside the scope. If no new batch is found just below, the
-                    ' used-up flag is rolled back with everything else.
-                    generale.model.SaveChanges()
-
-                    'Ora cerchiamo quello nuovo!
-                    Dim query6 As IQueryable(Of LottoNRE) = generale.model.LottiNRE.Where(Function(p) p.codEsito = "00" And Not p.lottoEsaurito).OrderBy(Function(p) p.dataRichiesta)
-                    If query6.Count < 1 Then Throw New Exception("Errore: Non esistono altri lotti di NRE disponibili! Scaricare altri lotti prima di proseguire: -  NRE:" & NRE)
-                    Dim lotto As LottoNRE = query6.First
-                    ago = lotto.codLotto
-                    agp = lotto.identificativoLotto
-
-                    'Facciamo un controllo di congruenza
-                    If c.Trim <> (lotto.codRegione.Trim & lotto.codRagLotto.Trim) Then Throw New Exception("Errore: Controllo di congruenza parametri Lotto: " & c.Trim & " <> " & lotto.codRegione.Trim & lotto.codRagLotto.Trim)
-
-                    ' A new batch starts with an all-zeros counter, which is the next number
-                    ' handed out.
+                    'Dividiamo ora il NRE nei vari pezzi
+                    c = NRE.Substring(0, 5)
+                    agp = NRE.Substring(5, 1)
+                    ' The identifier sets the split of the last 9 characters: 0 gives 7+2, 1 gives
+                    ' 6+3, 2 gives 5+4 and 3 gives 4+5. Any other value aborts the call.
                     Select Case agp
                         Case "0"
-                            pag = "00"
+                            ago = NRE.Substring(6, 7)
+                            pag = NRE.Substring(13, 2)
+                            ' An all-nines counter marks the last number of the batch. It is still
+                            ' handed out now, and the number stored for the next call comes from a new
+                            ' batch.
+                            If pag = "99" Then finito = True
                         Case "1"
-                            pag = "000"
+                            ago = NRE.Substring(6, 6)
+                            pag = NRE.Substring(12, 3)
+                            If pag = "999" Then finito = True
                         Case "2"
-                            pag = "0000"
+                            ago = NRE.Substring(6, 5)
+                            pag = NRE.Substring(11, 4)
+                            If pag = "9999" Then finito = True
                         Case "3"
-                            pag = "00000"
+                            ago = NRE.Substring(6, 4)
+                            pag = NRE.Substring(10, 5)
+                            If pag = "99999" Then finito = True
                         Case "4"
                             Throw New Exception("Errore: Identificativo lotto non riconosciuto: " & agp & " -  NRE:" & NRE)
                         Case Else
                             Throw New Exception("Errore: Identificativo lotto non riconosciuto: " & agp & " -  NRE:" & NRE)
                     End Select
-                End If
 
-                'Costruiamo ora il prossimo NRE
-                nreNuovo = c & agp & ago & pag
+                    'si passa agp e ago e prosegue
+                    'pag è la numerazione da incrementare continuamente
 
-                If nreNuovo.Length <> 15 Then Throw New Exception("Errore: prossimoNRE di lunghezza diversa da 15 caratteri: " & nreNuovo)
+                    If Not finito Then
+                        'cerchiamo il numeratore pag e lo incrementiamo di 1
+                        nnn = Convert.ToInt64(pag) + 1
+                        numero = nnn.ToString
+                        While numero.Length < pag.Length
+                            numero = "0" & numero
+                        End While
+                        pag = numero
+                    Else
+                        'siamo a fine numerazione
 
-                'Salviamo il prossimo NRE
-                Dim Riga As Config = (From p In generale.model.Config
-                                      Where p.Nome = "NREProssimo"
-                                      Select p).First
-                Riga.Valore = nreNuovo
-                Riga.Data = Now()
-                Riga.Autore = Environment.MachineName & " " & Environment.UserName & " " & passaA
+                        'prendiamo il codice del nuovo lotto
+                        Dim query8 As IQueryable(Of LottoNRE) = From p In generale.model.LottiNRE
+                                                                Where p.codLotto = ago And p.identificativoLotto = agp
+                                                                Select p
+                        ' Exactly one batch must match both code and identifier. Zero or several
+                        ' matches fail the whole call.
+                        If query8.Count <> 1 Then Throw New Exception("Errore: Piu' di un lotto con lo stesso codice: " & ago & " e id: " & agp & " -  NRE:" & NRE)
+                        Dim lott As LottoNRE = query8.First
+                        'aggiorna
+                        lott.lottoEsaurito = True
+                        lott.dataEsaurimento = Now()
+                        ' This save is inside the scope. If no new batch is found just below, the
+                        ' used-up flag is rolled back with everything else.
+                        generale.model.SaveChanges()
 
-                Call generale.model.SaveChanges()
-                tx.Complete()
-                result = True
+                        'Ora cerchiamo quello nuovo!
+                        Dim query6 As IQueryable(Of LottoNRE) = generale.model.LottiNRE.Where(Function(p) p.codEsito = "00" And Not p.lottoEsaurito).OrderBy(Function(p) p.dataRichiesta)
+                        If query6.Count < 1 Then Throw New Exception("Errore: Non esistono altri lotti di NRE disponibili! Scaricare altri lotti prima di proseguire: -  NRE:" & NRE)
+                        Dim lotto As LottoNRE = query6.First
+                        ago = lotto.codLotto
+                        agp = lotto.identificativoLotto
+
+                        'Facciamo un controllo di congruenza
+                        If c.Trim <> (lotto.codRegione.Trim & lotto.codRagLotto.Trim) Then Throw New Exception("Errore: Controllo di congruenza parametri Lotto: " & c.Trim & " <> " & lotto.codRegione.Trim & lotto.codRagLotto.Trim)
+
+                        ' A new batch starts with an all-zeros counter, which is the next number
+                        ' handed out.
+                        Select Case agp
+                            Case "0"
+                                pag = "00"
+                            Case "1"
+                                pag = "000"
+                            Case "2"
+                                pag = "0000"
+                            Case "3"
+                                pag = "00000"
+                            Case "4"
+                                Throw New Exception("Errore: Identificativo lotto non riconosciuto: " & agp & " -  NRE:" & NRE)
+                            Case Else
+                                Throw New Exception("Errore: Identificativo lotto non riconosciuto: " & agp & " -  NRE:" & NRE)
+                        End Select
+                    End If
+
+                    'Costruiamo ora il prossimo NRE
+                    nreNuovo = c & agp & ago & pag
+
+                    If nreNuovo.Length <> 15 Then Throw New Exception("Errore: prossimoNRE di lunghezza diversa da 15 caratteri: " & nreNuovo)
+
+                    'Salviamo il prossimo NRE
+                    Dim Riga As Config = (From p In generale.model.Config
+                                          Where p.Nome = "NREProssimo"
+                                          Select p).First
+                    Riga.Valore = nreNuovo
+                    Riga.Data = Now()
+                    Riga.Autore = Environment.MachineName & " " & Environment.UserName & " " & passaA
+
+                    Call generale.model.SaveChanges()
+                    tx.Complete()
+                    result = True
             End Using
 
         Catch ex As Exception
@@ -678,66 +678,66 @@ Public Class MIR
             'Iniziamo la transaction
             Using tx As New System.Transactions.TransactionScope
 
-                'verifichiamo prima che il NREAttivo non sia presente
-                Dim rj As IQueryable(Of Config) = generale.model.Config.Where(Function(p) p.Nome = "NREAttivo")
-                ' Creates NREAttivo if it is missing and updates it if it exists. Duplicates are
-                ' refused.
-                If rj.Count = 0 Then
-                    Dim cfg As New Config
-                    cfg.Nome = "NREAttivo"
-                    cfg.Descrizione = ""
-                    cfg.Valore = "SI"
-                    cfg.Data = Now()
-                    cfg.Autore = Environment.MachineName & " " & Environment.UserName & " " & passaA
-                    generale.model.Config.AddObject(cfg)
-                ElseIf rj.Count = 1 Then
-                    Dim cfg As Config = rj.First
-                    cfg.Valore = "SI"
-                Else
-                    Throw New Exception("ERRORE: Piu' di un record NREAttivo nella tabella config")
-                End If
+                    'verifichiamo prima che il NREAttivo non sia presente
+                    Dim rj As IQueryable(Of Config) = generale.model.Config.Where(Function(p) p.Nome = "NREAttivo")
+                    ' Creates NREAttivo if it is missing and updates it if it exists. Duplicates are
+                    ' refused.
+                    If rj.Count = 0 Then
+                        Dim cfg As New Config
+                        cfg.Nome = "NREAttivo"
+                        cfg.Descrizione = ""
+                        cfg.Valore = "SI"
+                        cfg.Data = Now()
+                        cfg.Autore = Environment.MachineName & " " & Environment.UserName & " " & passaA
+                        generale.model.Config.AddObject(cfg)
+                    ElseIf rj.Count = 1 Then
+                        Dim cfg As Config = rj.First
+                        cfg.Valore = "SI"
+                    Else
+                        Throw New Exception("ERRORE: Piu' di un record NREAttivo nella tabella config")
+                    End If
 
-                'Peschiamo il prossimo lotto disponibile
-                Dim query6 As IQueryable(Of LottoNRE) = generale.model.LottiNRE.Where(Function(p) p.codEsito = "00" And Not p.lottoEsaurito).OrderBy(Function(p) p.dataRichiesta)
-                If query6.Count < 1 Then Throw New Exception("Errore: Non esistono altri lotti di NRE disponibili! Scaricare altri lotti prima di proseguire")
-                Dim lotto As LottoNRE = query6.First
-                Dim ago As String = lotto.codLotto
-                Dim agp As String = lotto.identificativoLotto
-                'C+NN
-                Dim c As String = lotto.codRegione & lotto.codRagLotto
-                Dim pag As String
-                Select Case agp
-                    Case "0"
-                        pag = "00"
-                    Case "1"
-                        pag = "000"
-                    Case "2"
-                        pag = "0000"
-                    Case "3"
-                        pag = "00000"
-                    Case "4"
-                        Throw New Exception("Errore: Identificativo lotto non riconosciuto: " & agp & " -  NRE:" & NRE)
-                    Case Else
-                        Throw New Exception("Errore: Identificativo lotto non riconosciuto: " & agp & " -  NRE:" & NRE)
-                End Select
+                    'Peschiamo il prossimo lotto disponibile
+                    Dim query6 As IQueryable(Of LottoNRE) = generale.model.LottiNRE.Where(Function(p) p.codEsito = "00" And Not p.lottoEsaurito).OrderBy(Function(p) p.dataRichiesta)
+                    If query6.Count < 1 Then Throw New Exception("Errore: Non esistono altri lotti di NRE disponibili! Scaricare altri lotti prima di proseguire")
+                    Dim lotto As LottoNRE = query6.First
+                    Dim ago As String = lotto.codLotto
+                    Dim agp As String = lotto.identificativoLotto
+                    'C+NN
+                    Dim c As String = lotto.codRegione & lotto.codRagLotto
+                    Dim pag As String
+                    Select Case agp
+                        Case "0"
+                            pag = "00"
+                        Case "1"
+                            pag = "000"
+                        Case "2"
+                            pag = "0000"
+                        Case "3"
+                            pag = "00000"
+                        Case "4"
+                            Throw New Exception("Errore: Identificativo lotto non riconosciuto: " & agp & " -  NRE:" & NRE)
+                        Case Else
+                            Throw New Exception("Errore: Identificativo lotto non riconosciuto: " & agp & " -  NRE:" & NRE)
+                    End Select
 
-                NRE = c & agp & ago & pag
+                    NRE = c & agp & ago & pag
 
-                If NRE.Length <> 15 Then Throw New Exception("Errore: prossimoNRE di lunghezza diversa da 15 caratteri: " & NRE)
+                    If NRE.Length <> 15 Then Throw New Exception("Errore: prossimoNRE di lunghezza diversa da 15 caratteri: " & NRE)
 
-                ' A new NREProssimo row is always inserted. ConsumaNRE accepts only exactly one
-                ' such row.
-                Dim newrecord As New Config
-                newrecord.Nome = "NREProssimo"
-                newrecord.Valore = NRE
-                newrecord.Descrizione = ""
-                newrecord.Data = Now()
-                newrecord.Autore = Environment.MachineName & " " & Environment.UserName & " " & passaA
-                generale.model.Config.AddObject(newrecord)
-                generale.model.SaveChanges()
-                tx.Complete()
+                    ' A new NREProssimo row is always inserted. ConsumaNRE accepts only exactly one
+                    ' such row.
+                    Dim newrecord As New Config
+                    newrecord.Nome = "NREProssimo"
+                    newrecord.Valore = NRE
+                    newrecord.Descrizione = ""
+                    newrecord.Data = Now()
+                    newrecord.Autore = Environment.MachineName & " " & Environment.UserName & " " & passaA
+                    generale.model.Config.AddObject(newrecord)
+                    generale.model.SaveChanges()
+                    tx.Complete()
 
-                result = True
+                    result = True
             End Using
         Catch ex As Exception
             errore = ex.Message
