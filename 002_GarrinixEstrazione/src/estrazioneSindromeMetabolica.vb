@@ -62,13 +62,14 @@ Public Class estrazioneSindromeMetabolica
     Private glicF As Integer = 0
     Private hdlM As Integer = 0
     Private hdlF As Integer = 0
+    Private pazientiStatisticaCompleta As New List(Of paziente)
 
     ''' <summary>
-    ''' New String(25) sets the upper bound to 25, so the initializer must list exactly 26
+    ''' New String(26) sets the upper bound to 26, so the initializer must list exactly 27
     ''' names.
     ''' </summary>
-    Private CampiSM() As String = New String(25) {"Medico", "Data estrazione", "Codice fiscale", "Nome assistito", "Cognome assistito", _
-                     "Data nascita", "Sesso", "Diabete", _
+    Private CampiSM() As String = New String(26) {"Medico", "Data estrazione", "Codice fiscale", "Nome assistito", "Cognome assistito", _
+                     "Data nascita", "Sesso", "Diabete", "Data insorgenza diabete", _
                      "Pressione arteriosa MAX", "Data rilevazione PAMAX", "Pressione arteriosa MIN", "Data rilevazione PAMIN", _
                      "Altezza", "Data altezza", _
                      "Peso", "Data peso", _
@@ -170,7 +171,7 @@ Public Class estrazioneSindromeMetabolica
 
 
     Public Function getTableHeader() As String()
-        Return CampiTableHeader
+        Return CampiSM
     End Function
 
     Public Function getIntestazione(medico As String, quadrimestre As Byte) As String()
@@ -378,6 +379,7 @@ Public Class estrazioneSindromeMetabolica
 
             Maschi = 0
             Femmine = 0
+            pazientiStatisticaCompleta.Clear()
 
             Dim RigaStat As String
 
@@ -414,7 +416,7 @@ Public Class estrazioneSindromeMetabolica
                                             & .rigaEstrazioneSM.pmax.Value & "/" & .rigaEstrazioneSM.pmin.Value & vbTab _
                                             & .rigaEstrazioneSM.trigliceridi.Value & vbTab _
                                             & .rigaEstrazioneSM.hdl.Value
-
+                        pazientiStatisticaCompleta.Add(pazienti(i))
                     End If
 
                 End With
@@ -426,7 +428,7 @@ Public Class estrazioneSindromeMetabolica
 
         ' The file is written even when nothing was recomputed. It goes under EXPORTS in the
         ' Garrinix directory and is overwritten each time.
-        SalvaFileStatistica(m_directoryGarrinix & "\EXPORTS\SindromeMetabolicaCompleta.xls", Quadrimestre)
+        SalvaFileStatistica(m_directoryGarrinix & "\EXPORTS\SindromeMetabolicaCompleta.xls", Quadrimestre, pazientiStatisticaCompleta)
 
     End Sub
     Public Sub ElaboraStatistica(SoloArruolati As Boolean, Quadrimestre As Byte, Optional ricalcola As Boolean = True)
@@ -718,7 +720,7 @@ Public Class estrazioneSindromeMetabolica
     ''' <summary>
     ''' salvataggio file STATISTICA in formato XLS
     ''' </summary>
-    Private Sub SalvaFileStatistica(fullFileName As String, quadrimestre As Byte)
+    Private Sub SalvaFileStatistica(fullFileName As String, quadrimestre As Byte, Optional righe As List(Of paziente) = Nothing)
 
         m_status = "Salvataggio file statistica XLS"
         RaiseEvent Status_Updated()
@@ -737,7 +739,7 @@ Public Class estrazioneSindromeMetabolica
 
         Try
             ' The label column is 130 wide and the three number columns 54, matching the four
-            ' cells of each row below.
+            ' cells of each statistics row below.
             sheet.Table.Columns.Add(New WorksheetColumn(Width:=130))
             sheet.Table.Columns.Add(New WorksheetColumn(Width:=54))
             sheet.Table.Columns.Add(New WorksheetColumn(Width:=54))
@@ -801,6 +803,11 @@ Public Class estrazioneSindromeMetabolica
             row.Cells.Add(New WorksheetCell(hdlM.ToString))
             row.Cells.Add(New WorksheetCell(hdlF.ToString))
             row.Cells.Add(New WorksheetCell((hdlM + hdlF).ToString))
+            If righe IsNot Nothing Then
+                For Each p As paziente In righe
+                    AggiungiRigaFileStatistica(sheet, p)
+                Next
+            End If
 
         Catch ex As Exception
             Throw New Exception("Errore riempiendo il file Excel", ex)
@@ -848,13 +855,13 @@ Public Class estrazioneSindromeMetabolica
 
 
             For i As Integer = 0 To pazienti.Count - 1
-                If pazienti(i).adesioneProgettoDolore Then
+                If pazienti(i).adesioneProgettoSMetabolica Then
                     row = sheet.Table.Rows.Add()
 
                     Dim colonneCSV() As String
                     ' The nominal row is built as one delimited string and split back into
                     ' cells here, so the separator must not appear inside a value.
-                    colonneCSV = Split(pazienti(i).rigaEstrazioneSM.getCSV(NomeMedico, DataFineEstrazione), pazienti(i).rigaEstrazioneQuick.SeparatoreCSV)
+                    colonneCSV = Split(pazienti(i).rigaEstrazioneSM.getCSV(NomeMedico, DataFineEstrazione), pazienti(i).rigaEstrazioneSM.SeparatoreCSV)
 
                     For cColonna As Integer = 0 To colonneCSV.Length - 1
                         StyleEven = "Default"
@@ -1213,33 +1220,33 @@ Public Class estrazioneSindromeMetabolica
                         ' A zero field means the value was not recorded in that measure row,
                         ' so it never replaces an earlier reading.
                         If Not .misure.Item(x).pressioneMin = 0 Then
-                            .rigaEstrazioneSM.pmin = New ValueDecimalDate
+                            If .rigaEstrazioneSM.pmin Is Nothing Then .rigaEstrazioneSM.pmin = New ValueDecimalDate
                             If .rigaEstrazioneSM.pmin.data < .misure.Item(x).dataMisura Then .rigaEstrazioneSM.pmin = New ValueDecimalDate(.misure.Item(x).pressioneMin, .misure.Item(x).dataMisura)
                         End If
                         If Not .misure.Item(x).pressioneMax = 0 Then
-                            .rigaEstrazioneSM.pmax = New ValueDecimalDate
+                            If .rigaEstrazioneSM.pmax Is Nothing Then .rigaEstrazioneSM.pmax = New ValueDecimalDate
                             If .rigaEstrazioneSM.pmax.data < .misure.Item(x).dataMisura Then .rigaEstrazioneSM.pmax = New ValueDecimalDate(.misure.Item(x).pressioneMax, .misure.Item(x).dataMisura)
                         End If
 
                         If Not .misure.Item(x).altezza = 0 Then
-                            .rigaEstrazioneSM.altezza = New ValueDecimalDate
+                            If .rigaEstrazioneSM.altezza Is Nothing Then .rigaEstrazioneSM.altezza = New ValueDecimalDate
                             If .rigaEstrazioneSM.altezza.data < .misure.Item(x).dataMisura Then .rigaEstrazioneSM.altezza = New ValueDecimalDate(.misure.Item(x).altezza, .misure.Item(x).dataMisura)
                         End If
                         If Not .misure.Item(x).peso = 0 Then
-                            .rigaEstrazioneSM.peso = New ValueDecimalDate
+                            If .rigaEstrazioneSM.peso Is Nothing Then .rigaEstrazioneSM.peso = New ValueDecimalDate
                             If .rigaEstrazioneSM.peso.data < .misure.Item(x).dataMisura Then .rigaEstrazioneSM.peso = New ValueDecimalDate(.misure.Item(x).peso, .misure.Item(x).dataMisura)
                         End If
                         If Not .misure.Item(x).addome = 0 Then
-                            .rigaEstrazioneSM.addome = New ValueDecimalDate
+                            If .rigaEstrazioneSM.addome Is Nothing Then .rigaEstrazioneSM.addome = New ValueDecimalDate
                             If .rigaEstrazioneSM.addome.data < .misure.Item(x).dataMisura Then .rigaEstrazioneSM.addome = New ValueDecimalDate(.misure.Item(x).addome, .misure.Item(x).dataMisura)
                         End If
 
                         If Not .misure.Item(x).bmi = 0 Then
-                            .rigaEstrazioneSM.bmi = New ValueDecimalDate
+                            If .rigaEstrazioneSM.bmi Is Nothing Then .rigaEstrazioneSM.bmi = New ValueDecimalDate
                             If .rigaEstrazioneSM.bmi.data < .misure.Item(x).dataMisura Then .rigaEstrazioneSM.bmi = New ValueDecimalDate(.misure.Item(x).bmi, .misure.Item(x).dataMisura)
                         End If
                         If Not .misure.Item(x).vita = 0 Then
-                            .rigaEstrazioneSM.vita = New ValueDecimalDate
+                            If .rigaEstrazioneSM.vita Is Nothing Then .rigaEstrazioneSM.vita = New ValueDecimalDate
                             If .rigaEstrazioneSM.vita.data < .misure.Item(x).dataMisura Then .rigaEstrazioneSM.vita = New ValueDecimalDate(.misure.Item(x).vita, .misure.Item(x).dataMisura)
                         End If
 
@@ -1331,7 +1338,7 @@ Public Class estrazioneSindromeMetabolica
                         Return True
                     End If
 
-                    If es.nome.Substring(0, esenzione.Length).ToUpper = esenzione.ToUpper And (es.dataFine >= dataRicerca Or es.dataFine.ToOADate = 0) Then
+                    If Left(es.nome, esenzione.Length).ToUpper = esenzione.ToUpper And (es.dataFine >= dataRicerca Or es.dataFine.ToOADate = 0) Then
                         Return True
 
                     End If

@@ -582,10 +582,9 @@ Public Class paziente
         Dim result As New ValueStringDate
         Try
 
-            ' The loop returns the first match in list order, not the latest date, so the result
-            ' depends on the order in which prescriptions were added. If nothing matches, the
-            ' result keeps its default values.
-            For Each el In prescrizioni
+            ' The loop goes newest first, so the first match is the latest prescription. If
+            ' nothing matches, the result keeps its default values.
+            For Each el In prescrizioni.OrderByDescending(Function(p) p.dataPrescrizione)
                 If (el.dataPrescrizione >= dataDa AndAlso el.dataPrescrizione <= dataA) Then
                     ' This is a case-insensitive prefix test: a class "c10" matches the code
                     ' "C10AA05".

@@ -23,8 +23,8 @@ Public Class rigaEstrazioneQuick
     Property fumo As New ValueStringDate
     Property terapie As New List(Of ValueStringDate)
     ''' <summary>
-    ''' RiempiTerapie uses only the count of this list, which is 8, so the row always has 16 therapy
-    ''' columns.
+    ''' RiempiTerapie makes one pass per code of this list, which has 8, so the row always has 16
+    ''' therapy columns.
     ''' </summary>
     Dim ATCs As IList(Of String) = New String() _
     {"A10A", "A10BA", "A10BB", "A10BD", _
@@ -162,14 +162,14 @@ Public Class rigaEstrazioneQuick
     End Sub
 
     ''' <summary>
-    ''' Each of the 8 passes adds one ValueStringDate, and every call gets the same keyfarms and
-    ''' date range.
+    ''' Each of the 8 passes adds one ValueStringDate, from the keyfarms of its own ATC code (one
+    ''' entry per code, in ATCs order), over the same date range.
     ''' </summary>
-    Sub RiempiTerapie(keyfarms As garrinix.helper.KeyfarmFromATC)
+    Sub RiempiTerapie(keyfarms As List(Of garrinix.helper.KeyfarmFromATC))
         Dim i As Int16
         With m_paz
             For i = 0 To ATCs.Count - 1
-                terapie.Add(.GetLastPrescriz_byKeyfarms(keyfarms, m_dataDa, m_dataA))
+                terapie.Add(.GetLastPrescriz_byKeyfarms(keyfarms(i), m_dataDa, m_dataA))
             Next
         End With
     End Sub

@@ -171,11 +171,11 @@ Public Class Catalogo
                     If Not fileNameNoExt.Contains("_") Then Continue For
 
                     ' The authority is matched against the end of the text before the first
-                    ' underscore, and only nomeASL is uppercased. For example
+                    ' underscore, both uppercased. For example
                     ' "GARRINIX-CATASL1_42.bak" with nomeASL "asl1" gives "GARRINIX-CATASL1", which
                     ' ends with "ASL1" and is kept. An empty nomeASL matches every file, so
                     ' nothing is deleted.
-                    If fileNameNoExt.Split("_"c)(0).EndsWith(nomeASL.ToUpper) Then
+                    If fileNameNoExt.Split("_"c)(0).ToUpper.EndsWith(nomeASL.ToUpper) Then
                         ' If several files match, the last one returned by GetFiles overwrites the
                         ' earlier ones. When none match, fileDaImportare keeps the caller's value.
                         fileDaImportare = fn

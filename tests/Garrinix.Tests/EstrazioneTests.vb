@@ -279,6 +279,14 @@ Public Class EstrazioneTests
         Dim bdf As New List(Of Type_tsfbdf01) From {Farmaco(1, "A10AE04", "LANTUS"), Farmaco(2, "A10BA02", "METFORALMIN"), Farmaco(3, "A10AB01", "HUMULIN")}
         Assert.Equal({1, 3}, Garrinix.helper.KeyfarmFromATC.GetKeyfarms_byATC("A10A", bdf))
         Assert.Empty(New Garrinix.helper.KeyfarmFromATC("", bdf).KeyFarms)
+
+        ' The latest prescription of a class wins, and each therapy column pair takes its own code.
+        Dim ricetta = Function(k As Integer, atc As String, giorni As Integer, nome As String) New Garrinix.Estrazione.prescrizione With {.dataPrescrizione = fine.AddDays(-giorni), .farmaco = New farmaco With {.farmacoID = k, .ATC = atc, .NomeCommerciale = nome}}
+        p.prescrizioni.AddRange({ricetta(2, "A10BA02", 40, "METFORALMIN"), ricetta(2, "A10BA02", 5, "METFORMINA"), ricetta(1, "A10AE04", 30, "LANTUS")})
+        Assert.Equal("METFORMINA", p.GetLastATC("a10b", fine.AddYears(-1), fine).Value)
+        Dim riga As New rigaEstrazioneQuick(p, fine.AddYears(-1), fine)
+        riga.RiempiTerapie({"A10A", "A10BA", "A10BB", "A10BD", "A10BF", "A10BG", "A10BH", "A10BX"}.Select(Function(c) New Garrinix.helper.KeyfarmFromATC(c, bdf)).ToList())
+        Assert.Equal({"LANTUS", "METFORMINA", Nothing}, riga.terapie.Take(3).Select(Function(t) t.Value))
     End Sub
 
 End Class

@@ -142,13 +142,13 @@ Public Class MSSQLTests
     Public Sub Catalogo_CercaFileTieneSoloLaPropriaASL()
         Dim cartella = CartellaNuova()
         Try
-            For Each nome In {"GARRINIX-CATASL1_42.bak", "GARRINIX-CATASL2_40.bak", "GARRINIX-CATASL2.bak", "altro_1.bak", "GARRINIX-CATASL3_1.txt"}
+            For Each nome In {"GARRINIX-CATAsl1_42.bak", "GARRINIX-CATASL2_40.bak", "GARRINIX-CATASL2.bak", "altro_1.bak", "GARRINIX-CATASL3_1.txt"}
                 File.WriteAllText(Path.Combine(cartella, nome), "")
             Next
             Dim trovato As String = Nothing, errore As String = ""
             Assert.True(New Catalogo().CatalogoCercaFile(cartella, "asl1", trovato, errore), errore)
-            Assert.Equal(Path.Combine(cartella, "GARRINIX-CATASL1_42.bak"), trovato)
-            Assert.Equal({"GARRINIX-CATASL1_42.bak", "GARRINIX-CATASL2.bak", "GARRINIX-CATASL3_1.txt", "altro_1.bak"},
+            Assert.Equal(Path.Combine(cartella, "GARRINIX-CATAsl1_42.bak"), trovato)
+            Assert.Equal({"GARRINIX-CATASL2.bak", "GARRINIX-CATASL3_1.txt", "GARRINIX-CATAsl1_42.bak", "altro_1.bak"},
                          Directory.GetFiles(cartella).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f, StringComparer.Ordinal).ToArray)
         Finally
             Directory.Delete(cartella, True)

@@ -72,7 +72,8 @@ Public Class SindromeMetabolicaTests
     Public Sub Statistica_per_sesso_nei_file_EXPORTS()
         Paziente(1, "M", 110, 150, 95, 200, 130, 35)
         Paziente(2, "F", 80, 120, 80, 100, 90, 60)
-        b.Inserisci(BtrieveTests.Rec(Of Type_esenz)("codcli", 1, "codpat1", 1, "numesticket1", "013"))
+        b.Inserisci(BtrieveTests.Rec(Of Type_esenz)("codcli", 1, "codpat1", 1, "numesticket1", "013"),
+                    BtrieveTests.Rec(Of Type_esenz)("codcli", 2, "codpat1", 1, "numesticket1", "48"))
         b.Inserisci(BtrieveTests.Rec(Of Type_tsfbdf01)("keyfarm", 10, "atc", "C02AC01", "nomecomm", "CATAPRESAN"))
         b.Inserisci(BtrieveTests.Rec(Of Type_prescriz)("Codcli", 1, "Data", oggi - 10, "Tipo", "F", "KeyFarm", 10, "Dex", "CATAPRESAN"))
         Impostazioni("AbilitaRicercaTrattamento") = True
@@ -84,14 +85,16 @@ Public Class SindromeMetabolicaTests
             Impostazioni("AbilitaRicercaTrattamento") = False
         End Try
 
-        For Each nome In {"SindromeMetabolica.xls", "SindromeMetabolicaCompleta.xls"}
-            Assert.Equal({"Progetto Sindrome Metabolica", "Medico: DR. MARIO ROSSI", "Periodo di riferimento: 2 quadrimestre", "|Maschi|Femmine|Totale",
+        Dim statistica = {"Progetto Sindrome Metabolica", "Medico: DR. MARIO ROSSI", "Periodo di riferimento: 2 quadrimestre", "|Maschi|Femmine|Totale",
                           "Numero pazienti arruolati|1|1|2", "girovita >102(M), >88(F)|1|0|1", "PA >130/85|1|0|1", "trigliceridi >150|1|0|1",
-                          "glicemia >110mg/dl|1|0|1", "HDL <40(M), <50(F)|1|0|1"}, Righe(nome))
-        Next
+                          "glicemia >110mg/dl|1|0|1", "HDL <40(M), <50(F)|1|0|1"}
+        Assert.Equal(statistica, Righe("SindromeMetabolica.xls"))
+        ' The complete report adds a row for each patient counted.
+        Assert.Equal(statistica.Concat({"CF1|110|130|150/95|200|35", "CF2|80|90|120/80|100|60"}), Righe("SindromeMetabolicaCompleta.xls"))
         With sm.pazienti(0).rigaEstrazioneSM
             Assert.Equal({"SI", "S", ""}, { .ese13, .trattamentoIpertensione, .trattamentoGlicemia})
         End With
+        Assert.Equal("NO", sm.pazienti(1).rigaEstrazioneSM.ese13)
     End Sub
 
     <Fact>
@@ -115,6 +118,19 @@ Public Class SindromeMetabolicaTests
         Elabora(Sub() sm.ElaboraStatistica(True, 1))
         Assert.Equal({"Numero pazienti arruolati|1|1|2", "girovita >102(M), >88(F)|1|0|1", "PA >130/85|1|1|2", "trigliceridi >150|1|0|1",
                       "glicemia >110mg/dl|1|0|1", "HDL <40(M), <50(F)|1|0|1"}, Righe("SindromeMetabolica.xls").Skip(4))
+
+        ' The nominal workbook: the field names over one row per enrolled patient.
+        Elabora(Sub() sm.SalvaFileExcelNominale(Path.Combine(b.dir, "EXPORTS", "Nominale.xls"), True))
+        Dim nominale = Righe("Nominale.xls").Select(Function(r) r.Split("|"c)).ToArray()
+        Assert.Equal({"Codice fiscale", "Diabete", "Data insorgenza diabete", "Pressione arteriosa MAX"}, {nominale(0)(2), nominale(0)(7), nominale(0)(8), nominale(0)(9)})
+        Assert.Equal({"CF1|131", "CF4|140"}, nominale.Skip(1).Select(Function(c) c(2) & "|" & c(9)))
+
+        ' Measures out of date order: the most recent one is kept.
+        Dim p As New paziente(9)
+        p.misure.AddRange({New misura(Now.AddDays(-5)) With {.addome = 90}, New misura(Now.AddDays(-50)) With {.addome = 120}})
+        p.rigaEstrazioneSM = New rigaEstrazioneSindromeMetabolica(p, Date.MinValue, Now)
+        sm.GEtLast_MisureSM(p)
+        Assert.Equal(90D, p.rigaEstrazioneSM.addome.Value)
     End Sub
 
     <Fact>
